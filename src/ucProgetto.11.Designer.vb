@@ -1,0 +1,66 @@
+Partial Class ucProgetto
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents Label146 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox35 As MICRO_RTU_GP_CONFIGURATOR.DratefenGroupBox
+    Friend WithEvents numStazioneTMRsecondi As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label143 As System.Windows.Forms.Label
+    Friend WithEvents Label144 As System.Windows.Forms.Label
+    Friend WithEvents Label145 As System.Windows.Forms.Label
+    Friend WithEvents TabPage28 As MICRO_RTU_GP_CONFIGURATOR.DratefenTabPage
+    Friend WithEvents Label155 As System.Windows.Forms.Label
+    Friend WithEvents TabPage29 As MICRO_RTU_GP_CONFIGURATOR.DratefenTabPage
+    Friend WithEvents Label170 As System.Windows.Forms.Label
+    Friend WithEvents TabPage30 As MICRO_RTU_GP_CONFIGURATOR.DratefenTabPage
+    Friend WithEvents Label197 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox40 As MICRO_RTU_GP_CONFIGURATOR.DratefenGroupBox
+    Friend WithEvents ToolStripLabel1 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripProgetto As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripLabelStazione As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripStazione As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents tmrModemSeriali As System.Windows.Forms.Timer
+    Friend WithEvents tmrLocaleSeriali As System.Windows.Forms.Timer
+    Friend WithEvents btnStazioneAggiungi As System.Windows.Forms.Button
+    Friend WithEvents btnStazioneRimuovi As System.Windows.Forms.Button
+    Friend WithEvents btnStazioneImporta As System.Windows.Forms.Button
+    Friend WithEvents numStazioneGPFile1RecStop As System.Windows.Forms.NumericUpDown
+    Friend WithEvents numStazioneGPFile1RecStart As System.Windows.Forms.NumericUpDown
+    Friend WithEvents numStazioneGPFile0RecStop As System.Windows.Forms.NumericUpDown
+    Friend WithEvents numStazioneGPFile0RecStart As System.Windows.Forms.NumericUpDown
+    Friend WithEvents StazioneEventiLabel As MICRO_RTU_GP_CONFIGURATOR.EventiLabel
+    Friend WithEvents StazioneEventiAbilitazione1 As MICRO_RTU_GP_CONFIGURATOR.EventiAbilitazione
+    Friend WithEvents StazioneEventiStato1 As MICRO_RTU_GP_CONFIGURATOR.EventiStato
+    Friend WithEvents GroupBox38 As MICRO_RTU_GP_CONFIGURATOR.DratefenGroupBox
+    Friend WithEvents txtNomeProgetto As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents pbStazioneModificaDataOra As System.Windows.Forms.ProgressBar
+    Friend WithEvents gbStazioneRemotoDataOra As MICRO_RTU_GP_CONFIGURATOR.DratefenGroupBox
+    Friend WithEvents gbStazioneLocaleDataOra As MICRO_RTU_GP_CONFIGURATOR.DratefenGroupBox
+    Friend WithEvents btnStazioneLeggiDataOraPC As System.Windows.Forms.Button
+    Friend WithEvents gbStazioneInviaLocale As MICRO_RTU_GP_CONFIGURATOR.DratefenGroupBox
+    Friend WithEvents gbStazioneInviaRemoto As MICRO_RTU_GP_CONFIGURATOR.DratefenGroupBox
+    Friend WithEvents btnStazioneInviaRemotoCFGparziale As System.Windows.Forms.Button
+    Friend WithEvents btnStazioneInviaRemotoCFGcompleta As System.Windows.Forms.Button
+    Friend WithEvents pbStazioneInvia As System.Windows.Forms.ProgressBar
+    Friend WithEvents gbStazioneRemotoLettura As MICRO_RTU_GP_CONFIGURATOR.DratefenGroupBox
+    Friend WithEvents btnStazioneLeggiRemotoCFGparziale As System.Windows.Forms.Button
+    Friend WithEvents btnStazioneLeggiRemotoCFGcompleta As System.Windows.Forms.Button
+    Friend WithEvents pbStazioneLettura As System.Windows.Forms.ProgressBar
+    Friend WithEvents gbStazioneLocaleLettura As MICRO_RTU_GP_CONFIGURATOR.DratefenGroupBox
+    Friend WithEvents btnStazioneLeggiLocaleCFGparziale As System.Windows.Forms.Button
+    Friend WithEvents btnStazioneLeggiLocaleCFGcompleta As System.Windows.Forms.Button
+    Friend WithEvents TabPage31 As MICRO_RTU_GP_CONFIGURATOR.DratefenTabPage
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox39 As MICRO_RTU_GP_CONFIGURATOR.DratefenGroupBox
+    Friend WithEvents StazioneEventiStato2 As MICRO_RTU_GP_CONFIGURATOR.EventiStato
+    Friend WithEvents TabPage32 As MICRO_RTU_GP_CONFIGURATOR.DratefenTabPage
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox41 As MICRO_RTU_GP_CONFIGURATOR.DratefenGroupBox
+    Friend WithEvents StazioneEventiStato3 As MICRO_RTU_GP_CONFIGURATOR.EventiStato
+    Friend WithEvents TabPage33 As MICRO_RTU_GP_CONFIGURATOR.DratefenTabPage
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox42 As MICRO_RTU_GP_CONFIGURATOR.DratefenGroupBox
+    Friend WithEvents StazioneEventiStato4 As MICRO_RTU_GP_CONFIGURATOR.EventiStato
+
+End Class
