@@ -6,6 +6,22 @@ Public Class frmVisualizzaLog
         Return UcDsLogger1.mLog
     End Function
 
+    Public Sub addLog(ByVal msg As String)
+        If Me.InvokeRequired Then
+            Me.Invoke(New addLogDsDelegate(AddressOf addLog), msg)
+        Else
+            UcDsLogger1.addLog(msg)
+        End If
+    End Sub
+
+    Public Sub addLog(ByVal ts As DateTime, ByVal msg As String)
+        If Me.InvokeRequired Then
+            Me.Invoke(New addLogDsDelegate2(AddressOf addLog), ts, msg)
+        Else
+            UcDsLogger1.addLog(ts, msg)
+        End If
+    End Sub
+
     Private Sub frmVisualizzaLog_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim inif As clsINI_Datastore
 

@@ -1,19 +1,19 @@
 Partial Class ucProgetto
     Inherits System.Windows.Forms.UserControl
 
-    Friend WithEvents TabPage34 As Controlli.DratefenTabPage
+    Friend WithEvents TabPage34 As MICRO_RTU_GP_CONFIGURATOR.DratefenTabPage
     Friend WithEvents Label45 As System.Windows.Forms.Label
-    Friend WithEvents gbStazioneTestAIN As Controlli.DratefenGroupBox
+    Friend WithEvents gbStazioneTestAIN As MICRO_RTU_GP_CONFIGURATOR.DratefenGroupBox
     Friend WithEvents lblStazioneTestAin1 As Label
     Friend WithEvents Label83 As Label
     Friend WithEvents Label84 As Label
-    Friend WithEvents gbStazioneTestTOT As Controlli.DratefenGroupBox
+    Friend WithEvents gbStazioneTestTOT As MICRO_RTU_GP_CONFIGURATOR.DratefenGroupBox
     Friend WithEvents Label167 As Label
     Friend WithEvents Label169 As Label
     Friend WithEvents txtStazioneTestGPain1 As TextBox
     Friend WithEvents lblStazioneTestAin2 As Label
     Friend WithEvents Label158 As Label
-    Friend WithEvents gbStazioneTestDIN As Controlli.DratefenGroupBox
+    Friend WithEvents gbStazioneTestDIN As MICRO_RTU_GP_CONFIGURATOR.DratefenGroupBox
     Friend WithEvents Label188 As Label
     Friend WithEvents txtStazioneTestGPtot4 As TextBox
     Friend WithEvents txtStazioneTestGPtot3 As TextBox
@@ -32,8 +32,8 @@ Partial Class ucProgetto
     Friend WithEvents Label189 As Label
     Friend WithEvents Label187 As Label
     Friend WithEvents Label186 As Label
-    Friend WithEvents gbStazioneTestSTATO As Controlli.DratefenGroupBox
-    Friend WithEvents gbStazioneTestINFO As Controlli.DratefenGroupBox
+    Friend WithEvents gbStazioneTestSTATO As MICRO_RTU_GP_CONFIGURATOR.DratefenGroupBox
+    Friend WithEvents gbStazioneTestINFO As MICRO_RTU_GP_CONFIGURATOR.DratefenGroupBox
     Friend WithEvents txtStazioneTestGPtensBatteria As TextBox
     Friend WithEvents Label194 As Label
     Friend WithEvents Label195 As Label
@@ -69,10 +69,10 @@ Partial Class ucProgetto
     Friend WithEvents indStazioneTestGPinp2 As ucIndicatoreDigitale
     Friend WithEvents indStazioneTestGPinp1 As ucIndicatoreDigitale
     Friend WithEvents tmrTest As Timer
-    Friend WithEvents TabPage35 As Controlli.DratefenTabPage
-    Friend WithEvents GroupBox48 As Controlli.DratefenGroupBox
+    Friend WithEvents TabPage35 As MICRO_RTU_GP_CONFIGURATOR.DratefenTabPage
+    Friend WithEvents GroupBox48 As MICRO_RTU_GP_CONFIGURATOR.DratefenGroupBox
     Friend WithEvents btnStazioneTestRemoto As Button
-    Friend WithEvents GroupBox49 As Controlli.DratefenGroupBox
+    Friend WithEvents GroupBox49 As MICRO_RTU_GP_CONFIGURATOR.DratefenGroupBox
     Friend WithEvents btnStazioneTestLocale As Button
     Friend WithEvents Label46 As Label
 End Class

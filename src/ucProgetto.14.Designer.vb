@@ -4,7 +4,7 @@ Partial Class ucProgetto
     Friend WithEvents Label183 As System.Windows.Forms.Label
     Friend WithEvents chkPOP3_del As System.Windows.Forms.CheckBox
     Friend WithEvents Label185 As System.Windows.Forms.Label
-    Friend WithEvents GroupBox47 As Controlli.DratefenGroupBox
+    Friend WithEvents GroupBox47 As MICRO_RTU_GP_CONFIGURATOR.DratefenGroupBox
     Friend WithEvents Label203 As System.Windows.Forms.Label
     Friend WithEvents numStazSendFileDelay As System.Windows.Forms.NumericUpDown
     Friend WithEvents Label202 As System.Windows.Forms.Label
@@ -28,9 +28,9 @@ Partial Class ucProgetto
     Friend WithEvents Label215 As System.Windows.Forms.Label
     Friend WithEvents Label216 As System.Windows.Forms.Label
     Friend WithEvents cmbStazioneTipoBatteria As System.Windows.Forms.ComboBox
-    Friend WithEvents TabPage40 As Controlli.DratefenTabPage
+    Friend WithEvents TabPage40 As MICRO_RTU_GP_CONFIGURATOR.DratefenTabPage
     Friend WithEvents Label224 As System.Windows.Forms.Label
-    Friend WithEvents GroupBox50 As Controlli.DratefenGroupBox
+    Friend WithEvents GroupBox50 As MICRO_RTU_GP_CONFIGURATOR.DratefenGroupBox
     Friend WithEvents txtPOP3emailAddr As System.Windows.Forms.TextBox
     Friend WithEvents Label217 As System.Windows.Forms.Label
     Friend WithEvents txtPOP3tcpPort As System.Windows.Forms.TextBox
@@ -42,15 +42,15 @@ Partial Class ucProgetto
     Friend WithEvents txtPOP3server As System.Windows.Forms.TextBox
     Friend WithEvents Label223 As System.Windows.Forms.Label
     Friend WithEvents btnStazioneAddEmailDS As System.Windows.Forms.Button
-    Friend WithEvents GroupBox51 As Controlli.DratefenGroupBox
-    Friend WithEvents GroupBox52 As Controlli.DratefenGroupBox
+    Friend WithEvents GroupBox51 As MICRO_RTU_GP_CONFIGURATOR.DratefenGroupBox
+    Friend WithEvents GroupBox52 As MICRO_RTU_GP_CONFIGURATOR.DratefenGroupBox
     Friend WithEvents chkBackupFTP As System.Windows.Forms.CheckBox
     Friend WithEvents Label219 As System.Windows.Forms.Label
     Friend WithEvents chkBackupEMAIL As System.Windows.Forms.CheckBox
     Friend WithEvents Label105 As System.Windows.Forms.Label
     Friend WithEvents chkBackupSMS As System.Windows.Forms.CheckBox
     Friend WithEvents Label218 As System.Windows.Forms.Label
-    Friend WithEvents gbStazioneTestCSQ As Controlli.DratefenGroupBox
+    Friend WithEvents gbStazioneTestCSQ As MICRO_RTU_GP_CONFIGURATOR.DratefenGroupBox
     Friend WithEvents txtStazioneTestCSQmin As System.Windows.Forms.TextBox
     Friend WithEvents Label225 As System.Windows.Forms.Label
     Friend WithEvents txtStazioneTestCSQmax As System.Windows.Forms.TextBox
@@ -59,7 +59,7 @@ Partial Class ucProgetto
     Friend WithEvents Label226 As System.Windows.Forms.Label
     Friend WithEvents Label228 As System.Windows.Forms.Label
     Friend WithEvents cmbStazioneBatteria As System.Windows.Forms.ComboBox
-    Friend WithEvents gbStazioneBatteriaAdv As Controlli.DratefenGroupBox
+    Friend WithEvents gbStazioneBatteriaAdv As MICRO_RTU_GP_CONFIGURATOR.DratefenGroupBox
     Friend WithEvents btnSalva As System.Windows.Forms.Button
     Friend WithEvents Label230 As System.Windows.Forms.Label
     Friend WithEvents Label231 As System.Windows.Forms.Label

@@ -1,0 +1,14 @@
+Public Class DratefenTabPage
+    Inherits TabPage
+  Public Sub New()
+      Me.SetStyle(ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer, True)
+      ' Required so OnNotifyMessage receives messages.
+      Me.SetStyle(ControlStyles.EnableNotifyMessage, True)
+  End Sub
+  Protected Overrides Sub OnNotifyMessage(ByVal m As System.Windows.Forms.Message)
+      ' Drops message 20 (WM_ERASEBKGND) so the background is not erased, avoiding flicker.
+      If m.Msg <> 20 Then
+          MyBase.OnNotifyMessage(m)
+      End If
+  End Sub
+End Class
