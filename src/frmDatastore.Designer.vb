@@ -31,6 +31,8 @@ Partial Class frmDatastore
         Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.AxWindowsMediaPlayer1 = New AxWMPLib.AxWindowsMediaPlayer()
         Me.UcProgetto1 = New MICRO_RTU_GP_CONFIGURATOR.ucProgetto()
+        Me.UcDSprincipale1 = New MICRO_RTU_GP_CONFIGURATOR.ucDSprincipale()
+        Me.UcDSdownload1 = New MICRO_RTU_GP_CONFIGURATOR.ucDSdownload()
         Me.MenuStrip1.SuspendLayout()
         CType(Me.AxWindowsMediaPlayer1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -139,6 +141,13 @@ Partial Class frmDatastore
         Me.UcProgetto1.Font = Nothing
         Me.UcProgetto1.Name = "UcProgetto1"
         '
+        'UcDSprincipale1, UcDSdownload1: one part shows at a time, in the same place as UcProgetto1
+        '
+        Me.UcDSprincipale1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.UcDSprincipale1.Name = "UcDSprincipale1"
+        Me.UcDSdownload1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.UcDSdownload1.Name = "UcDSdownload1"
+        '
         'frmDatastore
         '
         Me.AccessibleDescription = Nothing
@@ -147,6 +156,8 @@ Partial Class frmDatastore
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackgroundImage = Nothing
         Me.Controls.Add(Me.UcProgetto1)
+        Me.Controls.Add(Me.UcDSprincipale1)
+        Me.Controls.Add(Me.UcDSdownload1)
         Me.Controls.Add(Me.AxWindowsMediaPlayer1)
         Me.Controls.Add(Me.MenuStrip1)
         Me.Font = Nothing
@@ -172,4 +183,6 @@ Partial Class frmDatastore
     Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents LinguaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents UcProgetto1 As MICRO_RTU_GP_CONFIGURATOR.ucProgetto
+    Friend WithEvents UcDSprincipale1 As MICRO_RTU_GP_CONFIGURATOR.ucDSprincipale
+    Friend WithEvents UcDSdownload1 As MICRO_RTU_GP_CONFIGURATOR.ucDSdownload
 End Class

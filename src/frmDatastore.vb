@@ -36,6 +36,7 @@ Public Class frmDatastore
     ''' </summary>
     Public Sub New()
 
+        mFrmMain = Me
         'codice per storicizzazione della linguaue italiano ingles
         Dim filename As String
         Try
@@ -59,6 +60,10 @@ Public Class frmDatastore
         End Try
         InitializeComponent()
         ' Add any initialization after the InitializeComponent() call.
+        mLog = New frmVisualizzaLog
+        ' The handle lets the workers' addLog reach the log through Invoke before it is first shown.
+        Dim h As IntPtr = mLog.Handle
+        mostraParte(UcDSprincipale1)
 
     End Sub
 
@@ -187,6 +192,29 @@ Public Class frmDatastore
         AxWindowsMediaPlayer1.URL = UcProgetto1.fileDaSuonare
     End Sub
 
-    Private Sub UcProgetto1_Uscita() Handles UcProgetto1.Uscita
+    Private Sub UcProgetto1_Uscita() Handles UcProgetto1.Uscita, UcDSdownload1.Esci
+        mostraParte(UcDSprincipale1)
+    End Sub
+
+    ''' <summary>
+    ''' Shows one part (home menu, configurator, datastore, reports) and hides the others.
+    ''' </summary>
+    Private Sub mostraParte(ByVal parte As Control)
+        For Each c As Control In New Control() {UcDSprincipale1, UcProgetto1, UcDSdownload1}
+            c.Visible = c Is parte
+        Next
+    End Sub
+
+    Private Sub UcDSprincipale1_cfgRTU() Handles UcDSprincipale1.cfgRTU
+        mostraParte(UcProgetto1)
+    End Sub
+
+    Private Sub UcDSprincipale1_datastore() Handles UcDSprincipale1.datastore
+        UcDSdownload1.init()
+        mostraParte(UcDSdownload1)
+    End Sub
+
+    Private Sub UcDSdownload1_Suona() Handles UcDSdownload1.Suona
+        Suona(UcDSdownload1.getFileSuonoSMS())
     End Sub
 End Class
