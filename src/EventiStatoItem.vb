@@ -5,8 +5,8 @@ Public Class EventiStatoItem
     ''' Output 1 codes use only the even bits (mask &amp;H55) and output 2 only the odd bits
     ''' (&amp;HAA), so the two never overlap and can be added.
     ''' </summary>
-    Private valoriUscita1() As Integer = {0, 1, 4, 16, 65, 68}
-    Private valoriUscita2() As Integer = {0, 2, 8, 32, 130, 136}
+    Private valoriUscita1() As Integer = {0, 1, 4, 16, 64, 65, 68}
+    Private valoriUscita2() As Integer = {0, 2, 8, 32, 128, 130, 136}
 
 #Region "GESTIONE EVENTI CONTROLLO"
 

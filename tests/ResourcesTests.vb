@@ -60,7 +60,7 @@ Public Class ResourcesTests
 
     ' getAzione reads valoriUscita1/2 and the state field by SelectedIndex: each item must survive
     ' a write and read back.
-    <Fact(Skip:="cmbOut1Ev/cmbOut2Ev have 7 items (designer), valoriUscita1/2 only 6 codes: item 7 throws in getAzione")>
+    <Fact>
     Public Sub OgniVoceDelleAzioniTornaUguale()
         For Each cult In {"it", "en"}
             conCultura(cult, Sub()
