@@ -11,6 +11,8 @@ Public Class frmReport
         Me.ReportViewer1.ZoomMode = ZoomMode.Percent
         Me.ReportViewer1.ZoomPercent = 100
         Me.ReportViewer1.RefreshReport()
+        ' The Resize raised while the designer sized the form came before the split panels had their width.
+        frmReport_Resize(sender, e)
     End Sub
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click

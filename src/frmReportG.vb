@@ -13,6 +13,8 @@ Public Class frmReportG
         Me.ReportViewer1.ZoomMode = ZoomMode.Percent
         Me.ReportViewer1.ZoomPercent = 100
         Me.ReportViewer1.RefreshReport()
+        ' The Resize raised while the designer sized the form came before the split panels had their width.
+        frmReport_Resize(sender, e)
     End Sub
 
     Public Sub New(ByRef ds As dsTraccia, ByRef ds2 As DataTable, ByRef im As Object, ByRef im2 As Object)

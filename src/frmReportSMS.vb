@@ -10,6 +10,8 @@ Public Class frmReportSMS
         ReportViewer1.ZoomPercent = 100
 
         ReportViewer1.RefreshReport()
+        ' The Resize raised while the designer sized the form came before the split panels had their width.
+        frmReport_Resize(sender, e)
     End Sub
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click

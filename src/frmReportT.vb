@@ -8,6 +8,8 @@ Public Class frmReportT
         ReportViewer1.ZoomMode = ZoomMode.PageWidth
         ReportViewer1.ZoomPercent = 100
         ReportViewer1.RefreshReport()
+        ' The Resize raised while the designer sized the form came before the split panels had their width.
+        frmReport_Resize(sender, e)
     End Sub
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         ' Hides rather than closes, so the instance and its data remain.
