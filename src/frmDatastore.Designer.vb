@@ -33,6 +33,7 @@ Partial Class frmDatastore
         Me.UcProgetto1 = New MICRO_RTU_GP_CONFIGURATOR.ucProgetto()
         Me.UcDSprincipale1 = New MICRO_RTU_GP_CONFIGURATOR.ucDSprincipale()
         Me.UcDSdownload1 = New MICRO_RTU_GP_CONFIGURATOR.ucDSdownload()
+        Me.UcReport1 = New MICRO_RTU_GP_CONFIGURATOR.ucReport()
         Me.MenuStrip1.SuspendLayout()
         CType(Me.AxWindowsMediaPlayer1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -141,12 +142,14 @@ Partial Class frmDatastore
         Me.UcProgetto1.Font = Nothing
         Me.UcProgetto1.Name = "UcProgetto1"
         '
-        'UcDSprincipale1, UcDSdownload1: one part shows at a time, in the same place as UcProgetto1
+        'UcDSprincipale1, UcDSdownload1, UcReport1: one part shows at a time, in the same place as UcProgetto1
         '
         Me.UcDSprincipale1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.UcDSprincipale1.Name = "UcDSprincipale1"
         Me.UcDSdownload1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.UcDSdownload1.Name = "UcDSdownload1"
+        Me.UcReport1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.UcReport1.Name = "UcReport1"
         '
         'frmDatastore
         '
@@ -158,6 +161,7 @@ Partial Class frmDatastore
         Me.Controls.Add(Me.UcProgetto1)
         Me.Controls.Add(Me.UcDSprincipale1)
         Me.Controls.Add(Me.UcDSdownload1)
+        Me.Controls.Add(Me.UcReport1)
         Me.Controls.Add(Me.AxWindowsMediaPlayer1)
         Me.Controls.Add(Me.MenuStrip1)
         Me.Font = Nothing
@@ -185,4 +189,5 @@ Partial Class frmDatastore
     Friend WithEvents UcProgetto1 As MICRO_RTU_GP_CONFIGURATOR.ucProgetto
     Friend WithEvents UcDSprincipale1 As MICRO_RTU_GP_CONFIGURATOR.ucDSprincipale
     Friend WithEvents UcDSdownload1 As MICRO_RTU_GP_CONFIGURATOR.ucDSdownload
+    Friend WithEvents UcReport1 As MICRO_RTU_GP_CONFIGURATOR.ucReport
 End Class

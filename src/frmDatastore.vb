@@ -192,7 +192,7 @@ Public Class frmDatastore
         AxWindowsMediaPlayer1.URL = UcProgetto1.fileDaSuonare
     End Sub
 
-    Private Sub UcProgetto1_Uscita() Handles UcProgetto1.Uscita, UcDSdownload1.Esci
+    Private Sub UcProgetto1_Uscita() Handles UcProgetto1.Uscita, UcDSdownload1.Esci, UcReport1.Esci
         mostraParte(UcDSprincipale1)
     End Sub
 
@@ -200,7 +200,7 @@ Public Class frmDatastore
     ''' Shows one part (home menu, configurator, datastore, reports) and hides the others.
     ''' </summary>
     Private Sub mostraParte(ByVal parte As Control)
-        For Each c As Control In New Control() {UcDSprincipale1, UcProgetto1, UcDSdownload1}
+        For Each c As Control In New Control() {UcDSprincipale1, UcProgetto1, UcDSdownload1, UcReport1}
             c.Visible = c Is parte
         Next
     End Sub
@@ -212,6 +212,11 @@ Public Class frmDatastore
     Private Sub UcDSprincipale1_datastore() Handles UcDSprincipale1.datastore
         UcDSdownload1.init()
         mostraParte(UcDSdownload1)
+    End Sub
+
+    Private Sub UcDSprincipale1_report() Handles UcDSprincipale1.report
+        UcReport1.init()
+        mostraParte(UcReport1)
     End Sub
 
     Private Sub UcDSdownload1_Suona() Handles UcDSdownload1.Suona
