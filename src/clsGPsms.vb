@@ -189,4 +189,12 @@ Partial Public Class clsGPsms
 
     End Function
 
+    ''' <summary>
+    ''' s is the time token without its first character: "yy/MM/dd,hh:mm:ss" (the time may also be
+    ''' written hh.mm.ss), optionally followed by the time zone, e.g. "24/02/29,10:32:45+04".
+    ''' </summary>
+    Private Function setDate(ByVal s As String) As Boolean
+        Return Date.TryParseExact(Strings.Left(s, 17).Replace(".", ":"), "yy/MM/dd,HH:mm:ss", Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, timestamp)
+    End Function
+
 End Class

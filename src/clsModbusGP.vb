@@ -1057,6 +1057,28 @@ Public Class clsModbusGP
 
 
     '*** 5.6.2 ***
+    Public Function read_Timer1_2() As Boolean
+        Try
+            Dim v() As Integer
+            v = New Integer() {}
+            v = mModbus.Read_Holding_Registers(1048, 2)
+            If v.Length = 2 Then
+                ' Hour in bits 8-12 and minute in bits 0-5; decodeTmr reads the mode from the flag
+                ' bits that write_Timer1_2 added with encodeTmr.
+                mGP.TMR1 = New Date(2000, 1, 1, (v(0) \ &H100) And &H1F, v(0) And &H3F, 0)
+                mGP.TMR2 = New Date(2000, 1, 1, (v(1) \ &H100) And &H1F, v(1) And &H3F, 0)
+                mGP.TMR1mode = decodeTmr(v(0))
+                mGP.TMR2mode = decodeTmr(v(1))
+                Return True
+            Else
+                Return False
+            End If
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
+
+    '*** 5.6.2 ***
     Public Function write_Timer1_2() As Boolean
         Try
             Dim v() As Integer = New Integer(3) {}
@@ -1073,6 +1095,26 @@ Public Class clsModbusGP
             ' v has four elements, but a count of 2 sends only v(0) and v(1).
             vr = mModbus.Write_Multiple_Register(1048, 2, v)
             If vr.Length > 0 Then
+                Return True
+            Else
+                Return False
+            End If
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
+
+    '*** 8.2 ***
+    Public Function read_Modem_GSM() As Boolean
+        Try
+            Dim v() As Integer
+            v = New Integer() {}
+            v = mModbus.Read_Holding_Registers(2000, 4)
+            If v.Length = 4 Then
+                mGP.oraAcc = New Date(2000, 1, 1, v(0) \ &H100, v(0) Mod &H100, 0)
+                mGP.durataAcc = v(1)
+                mGP.freqAcc = v(2)
+                mGP.freqInvio = v(3)
                 Return True
             Else
                 Return False
@@ -1399,6 +1441,24 @@ Public Class clsModbusGP
                 End If
             Next
             Return True
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
+
+    '*** 10.1.5 ***
+    Public Function read_DataOra(ByRef d As Date) As Boolean
+        Try
+            Dim v() As Integer
+            v = New Integer() {}
+            v = mModbus.Read_Holding_Registers(4000, 7)
+            If v.Length = 7 Then
+                ' Register 4002, the day of the week, follows from the date and is not read.
+                d = New Date(v(0), v(1), v(3), v(4), v(5), v(6))
+                Return True
+            Else
+                Return False
+            End If
         Catch ex As Exception
             Return False
         End Try

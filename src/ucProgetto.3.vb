@@ -21,7 +21,7 @@ Partial Public Class ucProgetto
 
     'operazioni specializzate sui progetti
     Private mOperazioniProgetto As New clsOperazioniProgetto
-    'stato del progetto (0 vuoto, 1 aperto, 2 modificato) NON USATO ATTUALMENTE
+    'pagina (StatiUI) mostrata, impostata da setStato
     Private stato As Integer = 0
     '
     '
@@ -140,6 +140,7 @@ Partial Public Class ucProgetto
         MyBase.New()
         Dim a As Integer
         InitializeComponent()
+        mOperazioniProgetto.setProgetto(prj)
         'memorizza le pagine del TabControl e le toglie dalla visualizzazione
         ReDim tabs(TabControl1.TabPages.Count - 1)
         For a = 0 To TabControl1.TabPages.Count - 1

@@ -111,6 +111,68 @@ Partial Public Class ucProgetto
 
 #Region " Gestione Parametri PagineSetup "
 
+    'pagina da cui riparte un progetto nuovo
+    Private Enum statoProgetto As Integer
+        continua = StatiUI.PaginaWorkDir
+    End Enum
+
+    ''' <summary>
+    ''' Shows the one page of state page, sets the buttons from its PaginaSetup row and runs its
+    ''' setup routine. stato is set first, because the setup routines and setProgettoStazione read
+    ''' it through inProgetto(). Salva is enabled with Esci, and on the start page, where it closes.
+    ''' </summary>
+    Private Sub setStato(ByVal page As Integer)
+        stato = page
+        ' under Mono, Clear throws while the focus is on a page being removed: move it off first
+        TabControl1.Focus()
+        TabControl1.TabPages.Clear()
+        TabControl1.TabPages.Add(CType(tabs(page), TabPage))
+        btnAvanti.Enabled = PaginaSetup(page, 1)
+        btnIndietro.Enabled = PaginaSetup(page, 2)
+        btnHome.Enabled = PaginaSetup(page, 3)
+        btnEsci.Enabled = PaginaSetup(page, 4)
+        btnSalva.Enabled = PaginaSetup(page, 4) Or page = StatiUI.PaginaProgetto
+        If PaginaSetup(page, 5) IsNot Nothing Then CType(PaginaSetup(page, 5), funzionePagina).Invoke()
+        setProgettoStazione()
+    End Sub
+
+    'torna alla pagina iniziale fermando i timer delle seriali e del test
+    Private Sub setInizio()
+        tmrModemSeriali.Stop()
+        tmrLocaleSeriali.Stop()
+        tmrTest.Stop()
+        setStato(StatiUI.PaginaProgetto)
+    End Sub
+
+    'prima pagina della sezione progetto
+    Private Sub setInizioProgetto()
+        setStato(StatiUI.PaginaWorkDir)
+    End Sub
+
+    'prima pagina della sezione stazione
+    Private Sub setInizioStazione()
+        setStato(StatiUI.PaginaStazioneGenerale)
+    End Sub
+
+    Private Sub ucProgetto_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        setInizio()
+    End Sub
+
+    'centra pnlBack nel contenitore
+    Private Sub disegna()
+        If pnlBack.Parent IsNot Nothing Then
+            pnlBack.Location = New Point(Math.Max(0, (pnlBack.Parent.Width - pnlBack.Width) \ 2), Math.Max(0, (pnlBack.Parent.Height - pnlBack.Height) \ 2))
+        End If
+    End Sub
+
+    Private Sub ucProgetto_Layout(ByVal sender As Object, ByVal e As System.Windows.Forms.LayoutEventArgs) Handles Me.Layout
+        disegna()
+    End Sub
+
+    Private Sub ucProgetto_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+        disegna()
+    End Sub
+
 #End Region 'Gestione Parametri PagineSetup
 
 End Class
