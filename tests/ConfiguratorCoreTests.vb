@@ -139,6 +139,20 @@ Public Class ConfiguratorCoreTests
         End Using
     End Sub
 
+    ' Add station (btnStazioneAggiungi_Click): the template fills the station pages, the general page opens.
+    <Fact>
+    Public Sub NuovaStazioneDalModelloApreLaPaginaGenerale()
+        Dim staz As New clsRTUds
+        Assert.True(staz.load(modello(nomeStazioneDefault)))
+        Using uc As New ucProgetto
+            chiama(uc, "copyFromStaz", staz)
+            chiama(uc, "setStato", 10)
+            Assert.Equal(10, pagina(uc))
+            Assert.Equal("127.0.0.1", uc.txtFTP_server.Text)
+            Assert.Equal("Nuova_stazione", uc.ToolStripStazione.Text)
+        End Using
+    End Sub
+
     ' Avanti follows column 1 of MappaPagine and Indietro column 2, each enabled only where the page
     ' has a next/previous page; the station wizard from its first page as far as the GSM page.
     <Fact>
