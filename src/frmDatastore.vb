@@ -45,6 +45,8 @@ Public Class frmDatastore
             filename = IO.Path.Combine(filename, "MICRO-RTU_GP_CONFIGURATOR")
             filename = IO.Path.Combine(filename, "MICRO-RTU_GP_CONFIGURATOR.ini")
             inifile = filename
+            ' The folder must exist for the first save (language, log file, project) to create the ini file.
+            IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(inifile))
 
             Dim init As New clsINI_Datastore(inifile)
 
