@@ -65,16 +65,16 @@ Public Class MainWindowTests
             f.Show()
             Dim parti() As Control = {f.UcDSprincipale1, f.UcProgetto1, f.UcDSdownload1, f.UcReport1}
             Dim pulsanti() As Button = {Nothing, f.UcDSprincipale1.btnCfgRTU, f.UcDSprincipale1.btnDatastore, f.UcDSprincipale1.btnReport}
-            Dim esci() As Button = {Nothing, f.UcProgetto1.btnEsci, f.UcDSdownload1.btnEsci, f.UcReport1.btnEsci}
+            ' On its start page the configurator leaves through Salva (the page table disables Esci there).
+            Dim esci() As Button = {Nothing, f.UcProgetto1.btnSalva, f.UcDSdownload1.btnEsci, f.UcReport1.btnEsci}
             For i As Integer = 1 To 3
                 Assert.True(f.UcDSprincipale1.Visible)
                 pulsanti(i).PerformClick()
                 For j As Integer = 0 To 3
                     Assert.Equal(j = i, parti(j).Visible)
                 Next
-                ' Only the configurator asks before leaving.
                 Dim msgs As List(Of String) = rispondendo(AddressOf esci(i).PerformClick, 0, True)
-                Assert.Equal(If(i = 1, 1, 0), msgs.Count)
+                Assert.Empty(msgs)
             Next
             Assert.True(f.UcDSprincipale1.Visible)
         Finally
