@@ -789,9 +789,6 @@ Public Class clsOperazioniProgetto
             cfgmbus.mModbus = mModbus
             cfgmbus.mGP = CType(mStaz.cfg.mCfg, clsRTUcfgGP)
             If letturaCFG_GP_Completa(cfgmbus, pb, pbstart, pbstop) = False Then Return False
-            ' Unpacks memoria_aux into the station fields only after the register reads succeed.
-            ' Its own result is not checked, so the method returns True once the reads pass.
-            leggiParametriAuxGP(cfgmbus, mStaz)
             Return True
 
         Else
