@@ -35,8 +35,7 @@ Public Class StationJobsTests
     ' A project in a new folder: local line and modem on the stand-ins, one station from the
     ' template with a phone number, the given Modbus address and what cambia sets.
     Private Shared Function progetto(Optional ByVal indirizzo As Integer = 1, Optional ByVal cambia As Action(Of clsRTUcfgGP) = Nothing) As String
-        Dim dir As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
-        Directory.CreateDirectory(dir)
+        Dim dir As String = cartella()
         Dim prj As New clsProgetto
         Assert.True(prj.load(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, nomeProgettoDefault)))
         prj.workingdir = dir
