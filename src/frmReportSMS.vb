@@ -16,6 +16,7 @@ Public Class frmReportSMS
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         ' Hiding keeps this instance and its merged data for reuse.
+        Me.DialogResult = DialogResult.OK ' ends ShowDialog: under Mono Hide alone leaves the calling window disabled
         Me.Hide()
     End Sub
 

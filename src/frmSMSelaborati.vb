@@ -6,6 +6,7 @@ Public Class frmSMSelaborati
     ''' Hidden, not closed, so the form can be shown again.
     ''' </summary>
     Private Sub UcSMSnonGestiti1_Esci() Handles UcSMSelaborati1.Esci
+        Me.DialogResult = DialogResult.Cancel ' ends ShowDialog: under Mono Hide alone leaves the calling window disabled
         Me.Hide()
     End Sub
 
