@@ -152,10 +152,15 @@ Public Class DatastoreJobsTests
         Assert.Equal(2, ain1.Rows.Count)
         Assert.Equal(New Date(2024, 2, 29, 10, 32, 45), ain1.Rows(0)("DataOra"))
         Assert.Equal(New Date(2024, 3, 1, 8, 5, 0), ain1.Rows(1)("DataOra"))
-        ' the two lists as their buttons show them; Esci gives the main window back
+        ' the two lists as their buttons show them (and the SMS report); OK and Esci give the windows back
         Dim elaborati As List(Of String) = Nothing, nonGestiti As List(Of String) = Nothing, stazione As String = ""
+        Dim dopoReport As Boolean
         rispondi(Of frmSMSelaborati)(Sub(f)
                                          elaborati = righe(f.UcSMSelaborati1.lvSMS)
+                                         rispondi(Of frmReportSMS)(Sub(r) r.btnOK.PerformClick())
+                                         f.UcSMSelaborati1.btnReport.PerformClick()
+                                         dopoReport = f.Enabled
+                                         f.Enabled = True         ' else a failing run would wait here for ever
                                          f.UcSMSelaborati1.btnEsci.PerformClick()
                                      End Sub)
         premi("btnSMSelab")
@@ -168,6 +173,7 @@ Public Class DatastoreJobsTests
         Assert.Equal({testi(1), testi(0)}, elaborati)
         Assert.Equal({"CIAO"}, nonGestiti)
         Assert.Equal("Pozzo", stazione)
+        Assert.True(dopoReport)
         Assert.True(frm.Enabled)
     End Sub
 
