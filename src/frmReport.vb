@@ -18,6 +18,7 @@ Public Class frmReport
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
 
         ' Hide keeps the form and its loaded data, so it can be shown again.
+        Me.DialogResult = DialogResult.OK ' ends ShowDialog: under Mono Hide alone leaves the calling window disabled
         Me.Hide()
 
     End Sub

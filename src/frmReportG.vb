@@ -48,6 +48,7 @@ Public Class frmReportG
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         ' Hide keeps the form instance alive.
+        Me.DialogResult = DialogResult.OK ' ends ShowDialog: under Mono Hide alone leaves the calling window disabled
         Me.Hide()
     End Sub
 

@@ -10,52 +10,62 @@ Public Class frmSelezioneReport
 
     Private Sub btnAnnulla_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAnnulla.Click
         scelta = -1
+        Me.DialogResult = DialogResult.OK ' ends ShowDialog: under Mono Hide alone leaves the calling window disabled
         ' Hiding ends ShowDialog but keeps the form alive, so the caller can still read scelta.
         Me.Hide()
     End Sub
 
     Private Sub btnGrafico_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGrafico.Click
         scelta = 0
+        Me.DialogResult = DialogResult.OK ' ends ShowDialog: under Mono Hide alone leaves the calling window disabled
         Me.Hide()
     End Sub
 
     Private Sub btnT1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnT1.Click
         scelta = 1
+        Me.DialogResult = DialogResult.OK ' ends ShowDialog: under Mono Hide alone leaves the calling window disabled
         Me.Hide()
     End Sub
 
     Private Sub btnT2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnT2.Click
         scelta = 2
+        Me.DialogResult = DialogResult.OK ' ends ShowDialog: under Mono Hide alone leaves the calling window disabled
         Me.Hide()
     End Sub
 
     Private Sub btnT3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnT3.Click
         scelta = 3
+        Me.DialogResult = DialogResult.OK ' ends ShowDialog: under Mono Hide alone leaves the calling window disabled
         Me.Hide()
     End Sub
 
     Private Sub btnT4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnT4.Click
         scelta = 4
+        Me.DialogResult = DialogResult.OK ' ends ShowDialog: under Mono Hide alone leaves the calling window disabled
         Me.Hide()
     End Sub
 
     Private Sub btnT5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnT5.Click
         scelta = 5
+        Me.DialogResult = DialogResult.OK ' ends ShowDialog: under Mono Hide alone leaves the calling window disabled
         Me.Hide()
     End Sub
 
     Private Sub btnT6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnT6.Click
         scelta = 6
+        Me.DialogResult = DialogResult.OK ' ends ShowDialog: under Mono Hide alone leaves the calling window disabled
         Me.Hide()
     End Sub
 
     Private Sub btnT7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnT7.Click
         scelta = 7
+        Me.DialogResult = DialogResult.OK ' ends ShowDialog: under Mono Hide alone leaves the calling window disabled
         Me.Hide()
     End Sub
 
     Private Sub btnT8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnT8.Click
         scelta = 8
+        Me.DialogResult = DialogResult.OK ' ends ShowDialog: under Mono Hide alone leaves the calling window disabled
         Me.Hide()
     End Sub
     ''' <summary>

@@ -75,7 +75,6 @@ Public Class ucReport
         For i As Integer = 0 To 7
             If tracce(i).getTracciaSelected Then
                 tracce(i).getAINflags(sms, dati)
-                righe(i) = New DataTable
                 Dim db As New clsDBdatastore(prj, tracce(i).getTracciaStazione)
                 db.select_Traccia(tracce(i).getTracciaVariabile, sms, dati, dataDa(), dataA(), righe(i))
             End If

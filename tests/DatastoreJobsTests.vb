@@ -278,4 +278,26 @@ Public Class DatastoreJobsTests
         Assert.Equal(1, traccia(0, True, False).Rows.Count)
     End Sub
 
+    ' The report job from the home menu: an RP stored an hour ago is the row of trace 1 (AIN1) when Report
+    ' is pressed and its table chosen; after the report form's OK the main window takes input again.
+    <Fact>
+    Public Sub Report_TabellaDellaTraccia_DalDatabase()
+        Dim t As Date = Now.AddHours(-1)
+        Dim gp As New clsGPsms(prj.stazioni(0))
+        Assert.True(gp.decode("RP D> 10100001 1> 1234 2> -50 T: 10 20 30 40 0 0 0 0 0 0 @" & Format(t, "yy/MM/dd,HH.mm.ss") & " RTU/COD:00A1"))
+        Assert.True(New clsDBdatastore(prj, -1).creaTabelle)          ' as every datastore run does first
+        Assert.True(New clsDBdatastore(prj, 0).insert_GP_RP(gp))
+        chiama("UcDSprincipale1_report", frm)
+        Dim r As ucReport = frm.UcReport1
+        Assert.True(r.Visible)
+        r.UcReportTraccia1.cmbEnable.SelectedIndex = 1
+        rispondi(Of frmSelezioneReport)(Sub(f) f.btnT1.PerformClick())
+        rispondi(Of frmReportT)(Sub(f) f.btnOK.PerformClick())
+        r.btnReport.PerformClick()
+        Assert.Equal(1, r.ds.DataTable1.Rows.Count)
+        Assert.Equal(traccia(0, True, False).Rows(0)("Valore"), r.ds.DataTable1(0).Valore)
+        Application.DoEvents()
+        Assert.True(frm.Enabled)
+    End Sub
+
 End Class
