@@ -108,11 +108,11 @@ Public Class ReportsTests
 
     <Fact>
     Public Sub ReportSMS_IlPdfElencaGliSMSDalPiuRecente()
-        ' Rows as ucSMSelaborati.btnReport_Click builds them from the processed SMS (raw +CMGL time stamps).
+        ' Rows as ucSMSelaborati.btnReport_Click builds them from the processed SMS (+CMGL time stamps without quotes).
         Dim ds As New dsSMS
-        ds.DataTable1.Rows.Add("""23/12/31,23:50:00+04", """+393331112222""", "RP vecchio")
-        ds.DataTable1.Rows.Add("""24/03/05,10:00:00+04", """+393331112222""", "RP nuovo")
-        ds.DataTable1.Rows.Add("""24/01/15,07:30:00+04", """+393334445555""", "EV medio")
+        ds.DataTable1.Rows.Add("23/12/31,23:50:00+04", """+393331112222""", "RP vecchio")
+        ds.DataTable1.Rows.Add("24/03/05,10:00:00+04", """+393331112222""", "RP nuovo")
+        ds.DataTable1.Rows.Add("24/01/15,07:30:00+04", """+393334445555""", "EV medio")
         Dim dsTit As New dsTitolo
         dsTit.DataTable1.Rows.Add("SMS RICEVUTI")
         Dim s As String = pdf(New frmReportSMS(ds, dsTit).ReportViewer1)

@@ -78,7 +78,7 @@ Namespace Controlli
         End Sub
     End Class
 
-    ' One received SMS as the modem lists it (+CMGL): sender and timeStamp keep the modem's quotes.
+    ' One received SMS as the modem lists it (+CMGL): sender keeps the modem's quotes, timeStamp has none.
     Public Class clsSMS
         Public index As String = ""
         Public sender As String = ""

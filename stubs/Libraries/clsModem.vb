@@ -73,7 +73,7 @@ Namespace Controlli
                 If l.StartsWith("+CMGL:") Then
                     Dim f() As String = campi(l.Substring(6))
                     If f.Length < 5 Then Continue For
-                    sms = New clsSMS With {.index = f(0).Trim, .sender = f(2), .timeStamp = f(4).TrimEnd(""""c)}
+                    sms = New clsSMS With {.index = f(0).Trim, .sender = f(2), .timeStamp = f(4).Trim(""""c)}
                     list.Add(sms)
                 ElseIf sms IsNot Nothing Then
                     sms.message &= If(sms.message = "", "", vbCrLf) & l

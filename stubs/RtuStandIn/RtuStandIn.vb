@@ -1,13 +1,14 @@
 ' Stands in for the MICRO-RTU GP station and for the GSM modem that dials it (devices that can't be had here).
-'   rtu   <port> [address]           Modbus RTU slave (FC 03, 10, 14), register map in memory
-'   modem <port> <smsDir> [address]  AT commands (no echo); ATD<number> -> CONNECT 9600, then the same slave until "+++"
+' One station, one register map, reached two ways at once: RtuStandIn <localPort> <modemPort> <smsDir> [address]
+'   localPort  Modbus RTU slave (FC 03, 10, 14), register map in memory
+'   modemPort  AT commands (no echo); ATD<number> -> CONNECT 9600, then the same slave until "+++"
 ' SMS: files <index>.txt in smsDir; line 1 sender, line 2 time stamp yy/MM/dd,hh:mm:ss+zz, the rest the text.
 ' Data records (FC 14, records 0 and 1 only), times = seconds since 2000-01-01 00:00:00, 32-bit, low word first:
 '   file 0 record r, samples s = 2r, 2r+1: time 2024-01-01 00:00:00 + s minutes, ain1 1000*(s+1), ain2 -250*(s+1)
 '   file 1 record r: time 2024-01-01 (r+1):00:00, state &H10001+r, ain1 3000+r, ain2 -3000-r,
 '   event &H20000 Or (1 << r), totalizer t (1-4) 100000*t+r
 Module RtuStandIn
-    Dim porta As SerialPort
+    <ThreadStatic> Dim porta As SerialPort
     Dim indirizzo As Integer = 1
     Dim cartella As String
     Dim reg(65535) As Integer
@@ -16,20 +17,21 @@ Module RtuStandIn
     ReadOnly BASE As Long = CLng((New DateTime(2024, 1, 1) - New DateTime(2000, 1, 1)).TotalSeconds)
 
     Sub Main(args As String())
-        porta = New SerialPort(args(1), 19200, Parity.None, 8, StopBits.One) With {.ReadTimeout = 50}
-        porta.Open()
         ' machine id, then a few live values for the test page: AIN1/2, state, battery, temperature, totalizers, CSQ, firmware
         Dim iniziali = {0, &H3D00, 2, 5000, 3, &HF63C, 4, &H41, 6, 126, 7, 215, 8, 1234, 10, &HA0, 11, 1, 20, 18, 21, 15, 22, 21,
                         100, &H3D01, 101, 2, 102, 7, 103, 15}
         For i = 0 To iniziali.Length - 1 Step 2 : reg(iniziali(i)) = iniziali(i + 1) : Next
-        If args(0) = "modem" Then
-            cartella = args(2) : Directory.CreateDirectory(cartella)
-            If args.Length > 3 Then indirizzo = CInt(args(3))
-            Modem()
-        Else
-            If args.Length > 2 Then indirizzo = CInt(args(2))
-            Slave(False)
-        End If
+        cartella = args(2) : Directory.CreateDirectory(cartella)
+        If args.Length > 3 Then indirizzo = CInt(args(3))
+        Call New Threading.Thread(Sub() Servi(args(1), True)).Start()
+        Servi(args(0), False)
+    End Sub
+
+    ' Each port on its own thread, with its own porta; the register map, clock and data files are the module's
+    Sub Servi(nome As String, ruoloModem As Boolean)
+        porta = New SerialPort(nome, 19200, Parity.None, 8, StopBits.One) With {.ReadTimeout = 50}
+        porta.Open()
+        If ruoloModem Then Modem() Else Slave(False)
     End Sub
 
     Function Leggi(buf As Byte()) As Integer
