@@ -559,17 +559,17 @@ Public Class clsRTUds
         Dim crtg As clsRTUcfgGP
         Dim t1, t2 As Long
         If crt.tipo = TipoStazione.GeneralPurpose Then
-            crtg = CType(x, clsRTUcfgGP)
+            crtg = CType(crt.cfg.mCfg, clsRTUcfgGP)
             t1 = crtg.oraAcc.Ticks
         Else
-            crtg = CType(x, clsRTUcfgGP)
+            crtg = CType(crt.cfg.mCfg, clsRTUcfgGP)
             t1 = crtg.oraAcc.Ticks
         End If
         If crt2.tipo = TipoStazione.GeneralPurpose Then
-            crtg = CType(y, clsRTUcfgGP)
+            crtg = CType(crt2.cfg.mCfg, clsRTUcfgGP)
             t2 = crtg.oraAcc.Ticks
         Else
-            crtg = CType(y, clsRTUcfgGP)
+            crtg = CType(crt2.cfg.mCfg, clsRTUcfgGP)
             t2 = crtg.oraAcc.Ticks
         End If
         If t1 < t2 Then
