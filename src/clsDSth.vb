@@ -470,7 +470,7 @@ Public Class clsDSth
             apps = Split(ts, ",")
             tim = apps(1).Substring(0, 8)
             dat = Format(CDate(apps(0).Substring(1)), "yy/MM/dd")
-            dat = Format(CDate(dat), "dd/MM/yyyy")
+            dat = Format(Date.ParseExact(dat, "yy/MM/dd", System.Globalization.CultureInfo.CurrentCulture), "dd/MM/yyyy")
             getDate = dat & " " & tim
         Catch ex As Exception
             Dim d As New DateTime
