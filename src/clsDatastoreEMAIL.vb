@@ -59,7 +59,7 @@ Public Class clsDatastoreEMAIL
         Dim s As String
         Try
 
-            ' An empty body throws here, and the catch below drops the message without logging it.
+            ' An empty body throws here, and the catch below logs the error and drops the message.
             s = CStr(body(0))
             mLog.addLog(My.Resources.DS_email & My.Resources.DS_prima_riga & s)
 
@@ -78,6 +78,7 @@ Public Class clsDatastoreEMAIL
             End If
         Catch ex As Exception
             'errore processo email ' acq dati da RTU - msg da processare non gestito 
+            mLog.addLog(My.Resources.DS_email & My.Resources.DS_errore_eccezione & " : " & ex.ToString)
         End Try
     End Sub
     Private Function estraiCodRTU(ByRef msg As String, ByRef codrtu As Integer) As Boolean
