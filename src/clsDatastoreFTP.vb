@@ -6,6 +6,7 @@ Public Class clsDatastoreFTP
     Private op As clsOperazioniProgetto
     Private body As ArrayList
     Private subj As String
+    Private erroreDB As Boolean
 
 
     Public Sub New(ByRef p As clsProgetto)
@@ -21,11 +22,12 @@ Public Class clsDatastoreFTP
     Public Sub processFTPfiles()
         Dim ind As Int32
         For ind = 0 To op.ftpDwnFiles.Count - 1
+            erroreDB = False
             processFTP(op.ftpDwnFiles(ind), op.ftpDwnPrefix(ind))
             Try
-                ' Each file is deleted after processing, whatever the outcome, unless backupFTP is
-                ' set. A failed delete is ignored.
-                If prj.backupFTP = False Then
+                ' Each file is deleted after processing unless backupFTP is set or a row could
+                ' not be stored. A failed delete is ignored.
+                If prj.backupFTP = False AndAlso Not erroreDB Then
                     IO.File.Delete(op.ftpDwnFiles(ind))
                 End If
             Catch ex As Exception
@@ -225,7 +227,11 @@ Public Class clsDatastoreFTP
             d = New Date(vs(0).Substring(6, 4), vs(0).Substring(3, 2), vs(0).Substring(0, 2), vs(1).Substring(0, 2), vs(1).Substring(3, 2), vs(1).Substring(6, 2))
             in1 = toRegister(vs(2))
             in2 = toRegister(vs(3))
-            insertDB_GP_File0_riga(ind, d, in1, in2)
+            Try
+                If Not insertDB_GP_File0_riga(ind, d, in1, in2) Then erroreDB = True
+            Catch exDB As Exception
+                erroreDB = True
+            End Try
         Catch ex As Exception
         End Try
     End Function
@@ -293,7 +299,11 @@ Public Class clsDatastoreFTP
             t2 = vs(7)
             t3 = vs(8)
             t4 = vs(9)
-            insertDB_GP_File1_riga(ind, d, in1, in2, sta, eve, t1, t2, t3, t4)
+            Try
+                If Not insertDB_GP_File1_riga(ind, d, in1, in2, sta, eve, t1, t2, t3, t4) Then erroreDB = True
+            Catch exDB As Exception
+                erroreDB = True
+            End Try
         Catch ex As Exception
         End Try
     End Function

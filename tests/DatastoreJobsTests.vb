@@ -206,6 +206,15 @@ Public Class DatastoreJobsTests
         Assert.Equal(New Date(2024, 1, 16, 9, 30, 0), Assert.Single(traccia(0, False, True).Rows)("DataOra"))
         Assert.False(File.Exists(Path.Combine(ftpDir, "dati_00A1_1.csv")))
         Assert.True(File.Exists(Path.Combine(dir, "dati_00A1_1.csv")))
+
+        ' Without backup, a file whose rows could not be stored (no database) stays in the working folder.
+        prj.backupFTP = False
+        prj.namedb = Path.Combine(dir, "manca", "Impianto.mdb")
+        File.WriteAllLines(Path.Combine(ftpDir, "dati_00A1_2.csv"), {"DATE;TIME;AIN1;AIN2", "17/01/2024;09.30.00;1500;-100"})
+        Dim ftp As New clsDatastoreFTP(prj)
+        Assert.True(ftp.getFTPfiles())
+        ftp.processFTPfiles()
+        Assert.True(File.Exists(Path.Combine(dir, "dati_00A1_2.csv")))
     End Sub
 
     ' Automatic start: the scheduler calls the station in its power-on window through the modem and stores
