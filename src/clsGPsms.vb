@@ -87,6 +87,7 @@ Partial Public Class clsGPsms
                     'ok
                 Else
                     'errore decodifica
+                    Return False
                 End If
                 Return True
             ElseIf (tokens(0) = "EV") Then ' evento

@@ -87,7 +87,7 @@ Public Class ConfiguratorCoreTests
         Assert.Equal(New Date(2024, 3, 1, 8, 5, 0), ev.timestamp)
     End Sub
 
-    ' setDate: the time as the modem writes it (colons, time zone) is read; a bad date fails the EV.
+    ' setDate: the time as the modem writes it (colons, time zone) is read; a bad date fails the EV and the RP.
     <Fact>
     Public Sub OraSmsConFusoOrarioLettaEDataErrataRifiutata()
         Dim staz As New clsRTUds
@@ -97,6 +97,7 @@ Public Class ConfiguratorCoreTests
         Assert.Equal(New Date(2024, 3, 1, 8, 5, 0), ev.timestamp)
         Assert.False(New clsGPsms(staz).decode(testoEV.Replace("24/03/01", "24/13/01")))
         Assert.False(New clsGPsms(staz).decode(testoEV.Replace(",08.05.00", "")))
+        Assert.False(New clsGPsms(staz).decode(testoRP.Replace("24/02/29", "24/13/29")))
     End Sub
 
     ' The tests below build ucProgetto, so they need ucProgetto.resx and My/Resources/Resources.resx.
