@@ -91,7 +91,7 @@ Public Class clsINI_Datastore
     '================================================================================================================================
     Private Function getSecKey(ByVal v As Integer) As String()
         ' Section and key come from columns 0-1 for culturaId 0 and 2-3 for culturaId 1.
-        Return New String() {Me.keys(v, 0 + Me.culturaId * 2), Me.keys(v, 1 + Me.culturaId * 2), Me.keys(v, 4 + Me.culturaId * 2)}
+        Return New String() {Me.keys(v, 0 + Me.culturaId * 2), Me.keys(v, 1 + Me.culturaId * 2), Me.keys(v, 4 + Me.culturaId)}
     End Function
 
     Private Function readKey(ByVal v As Integer) As String
