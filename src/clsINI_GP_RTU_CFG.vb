@@ -1236,14 +1236,14 @@ Public Class clsINI_GP_RTU_CFG
     End Sub
     Public Function load_Integratori_Soglia_Ingresso1() As Double
         Dim v As String = readKey(48)
-        Return CDbl(v)
+        Return toDouble(v)
     End Function
     Public Sub save_Integratori_Soglia_Ingresso1(ByRef d As Double)
         writeKey(48, toDoubleStr(d))
     End Sub
     Public Function load_Integratori_Soglia_Ingresso2() As Double
         Dim v As String = readKey(49)
-        Return CDbl(v)
+        Return toDouble(v)
     End Function
     Public Sub save_Integratori_Soglia_Ingresso2(ByRef d As Double)
         writeKey(49, toDoubleStr(d))
