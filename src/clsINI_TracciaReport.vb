@@ -50,7 +50,7 @@ Public Class clsINI_TracciaReport
         {"TRACCIA 4", "STAZIONE", "TRACK 4", "STATION"}, _
         {"TRACCIA 4", "VARIABILE", "TRACK 4", "VARIABLE"}, _
         {"TRACCIA 4", "ATTIVA", "TRACK 4", "ENABLED"}, _
-        {"TRACCIA 4", "INTERPOLA", "TRACK4", "INTERPOLATE"}, _
+        {"TRACCIA 4", "INTERPOLA", "TRACK 4", "INTERPOLATE"}, _
         {"TRACCIA 4", "SMS", "TRACK 4", "SMS"}, _
         {"TRACCIA 4", "DATI", "TRACK 4", "DATA"}, _
         {"TRACCIA 5", "STAZIONE", "TRACK 5", "STATION"}, _
