@@ -87,7 +87,7 @@ Public Class clsModbusGP
             v = mModbus.Read_Holding_Registers(4, 2)
             If v.Length = 2 Then
                 ' Register 4 is the low word and register 5 the high word.
-                st = v(1) * &H10000 + v(0)
+                st = CLng(v(1)) * &H10000 + v(0)
                 Return True
             Else
                 Return False
@@ -137,14 +137,14 @@ Public Class clsModbusGP
     '*** 1.8 ***
     Public Function read_Totalizzatore(ByVal n As Integer, ByRef cnt As Long) As Boolean
         Try
-            If n < 0 Or n > 4 Then Return False
+            If n < 0 Or n > 3 Then Return False
             Dim v() As Integer
             v = New Integer() {}
             ' Counter n uses register 8 + 2n for the low word and 9 + 2n for the high word. For
             ' example, n = 1 reads registers 10 and 11.
             v = mModbus.Read_Holding_Registers(8 + n * 2, 2)
             If v.Length = 2 Then
-                cnt = v(1) * &H10000 + v(0)
+                cnt = CLng(v(1)) * &H10000 + v(0)
                 Return True
             Else
                 Return False
@@ -360,6 +360,7 @@ Public Class clsModbusGP
                 mGP.GSMen = (v(0) And 1) <> 0
                 mGP.pinEn = (v(0) And 2) <> 0
                 mGP.csEn = (v(0) And 4) <> 0
+                mGP.tipoBat = (v(0) And 8) <> 0
                 Return True
             Else
                 Return False
@@ -699,14 +700,14 @@ Public Class clsModbusGP
                 mGP.INT_AIN2_En = (v(0) And &H20) <> 0
                 ' In each pair, the first register holds the low word and the second holds the
                 ' high word.
-                mGP.TOT1soglia1 = v(2) * &H10000 + v(1)
-                mGP.TOT2soglia1 = v(4) * &H10000 + v(3)
-                mGP.TOT3soglia1 = v(6) * &H10000 + v(5)
-                mGP.TOT4soglia1 = v(8) * &H10000 + v(7)
-                mGP.TOT1soglia2 = v(10) * &H10000 + v(9)
-                mGP.TOT2soglia2 = v(12) * &H10000 + v(11)
-                mGP.TOT3soglia2 = v(14) * &H10000 + v(13)
-                mGP.TOT4soglia2 = v(16) * &H10000 + v(15)
+                mGP.TOT1soglia1 = CLng(v(2)) * &H10000 + v(1)
+                mGP.TOT2soglia1 = CLng(v(4)) * &H10000 + v(3)
+                mGP.TOT3soglia1 = CLng(v(6)) * &H10000 + v(5)
+                mGP.TOT4soglia1 = CLng(v(8)) * &H10000 + v(7)
+                mGP.TOT1soglia2 = CLng(v(10)) * &H10000 + v(9)
+                mGP.TOT2soglia2 = CLng(v(12)) * &H10000 + v(11)
+                mGP.TOT3soglia2 = CLng(v(14)) * &H10000 + v(13)
+                mGP.TOT4soglia2 = CLng(v(16)) * &H10000 + v(15)
                 Return True
             Else
                 Return False
@@ -1015,8 +1016,8 @@ Public Class clsModbusGP
             v = New Integer() {}
             v = mModbus.Read_Holding_Registers(1044, 4)
             If v.Length = 4 Then
-                mGP.INTSogliaAIN1 = CLng(v(1) * &H10000 + v(0))
-                mGP.INTSogliaAIN2 = CLng(v(3) * &H10000 + v(2))
+                mGP.INTSogliaAIN1 = CLng(v(1)) * &H10000 + v(0)
+                mGP.INTSogliaAIN2 = CLng(v(3)) * &H10000 + v(2)
                 Return True
             Else
                 Return False

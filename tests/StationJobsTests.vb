@@ -268,7 +268,8 @@ Public Class StationJobsTests
         End Using
     End Sub
 
-    ' read_DataOra, read_Timer1_2 and read_Modem_GSM give back what their write_ twins sent.
+    ' read_DataOra, read_Timer1_2, read_Modem_GSM, read_Flags and the 32-bit thresholds give back what their
+    ' write_ twins sent.
     <Fact>
     Public Sub LettureRestituisconoLeScritture()
         Dim com As New Controlli.clsSeriale
@@ -304,6 +305,25 @@ Public Class StationJobsTests
             Assert.True(mb.read_Modem_GSM())
             Assert.Equal(New Date(2000, 1, 1, 23, 59, 0), mb.mGP.oraAcc)
             Assert.Equal("600 3 2", mb.mGP.durataAcc & " " & mb.mGP.freqAcc & " " & mb.mGP.freqInvio)
+
+            Assert.True(mb.read_Flags())
+            Dim bat As Boolean = mb.mGP.tipoBat
+            mb.mGP.tipoBat = Not bat
+            Assert.True(mb.write_Flags())
+            mb.mGP.tipoBat = bat
+            Assert.True(mb.read_Flags())
+            Assert.Equal(Not bat, mb.mGP.tipoBat)
+            mb.mGP.tipoBat = bat
+            Assert.True(mb.write_Flags())
+
+            mb.mGP.TOT4soglia2 = 3000000000L : mb.mGP.INTSogliaAIN2 = 3000000000L
+            Assert.True(mb.write_Soglie_Totalizzatori())
+            Assert.True(mb.write_Integratori_Analogici())
+            mb.mGP = New clsRTUcfgGP
+            Assert.True(mb.read_Soglie_Totalizzatori())
+            Assert.True(mb.read_Integratori_Analogici())
+            Assert.Equal(3000000000L, mb.mGP.TOT4soglia2)
+            Assert.Equal(3000000000.0, mb.mGP.INTSogliaAIN2)
         Finally
             com.Serial_Close()
         End Try
