@@ -242,6 +242,7 @@ Public Class clsOperazioniProgetto
             mModem.Set_Modem_Config(mPrj.getCS, mPrj.getPIN, "", 1500)
             Return True
         Catch ex As Exception
+            If Not mCom Is Nothing Then mCom.Serial_Close()
             Return False
         End Try
     End Function
