@@ -130,31 +130,32 @@ Public Class frmDatastore
                     Dim ini As New clsINI_Datastore(mFrmMain.inifile)
                     Dim wsdl As String = ini.load_update()
 
-                    Dim reader As New System.Xml.XmlTextReader(wsdl)
-                    reader.DtdProcessing = System.Xml.DtdProcessing.Ignore
-                    reader.MoveToContent()
-                    Dim elementName As String = ""
-                    ' The root element must match the name stored in the ini file, otherwise
-                    ' nothing is read and the attempt counts as unsuccessful.
-                    If (reader.NodeType = System.Xml.XmlNodeType.Element) And (reader.Name = ini.load_update_name) Then
-                        While (reader.Read())
-                            If reader.NodeType = System.Xml.XmlNodeType.Element Then
-                                ' Remembers the last opened element so the text node that follows
-                                ' is assigned to it.
-                                elementName = reader.Name
-                            Else
-                                If (reader.NodeType = System.Xml.XmlNodeType.Text) And (reader.HasValue) Then
-                                    If elementName = "version" Then
-                                        versione = reader.Value
-                                        vServerRead = convertVersionDratefen(reader.Value)
-                                    ElseIf elementName = "url" Then
-                                        url = reader.Value
+                    Using reader As New System.Xml.XmlTextReader(wsdl)
+                        reader.DtdProcessing = System.Xml.DtdProcessing.Ignore
+                        reader.MoveToContent()
+                        Dim elementName As String = ""
+                        ' The root element must match the name stored in the ini file, otherwise
+                        ' nothing is read and the attempt counts as unsuccessful.
+                        If (reader.NodeType = System.Xml.XmlNodeType.Element) And (reader.Name = ini.load_update_name) Then
+                            While (reader.Read())
+                                If reader.NodeType = System.Xml.XmlNodeType.Element Then
+                                    ' Remembers the last opened element so the text node that follows
+                                    ' is assigned to it.
+                                    elementName = reader.Name
+                                Else
+                                    If (reader.NodeType = System.Xml.XmlNodeType.Text) And (reader.HasValue) Then
+                                        If elementName = "version" Then
+                                            versione = reader.Value
+                                            vServerRead = convertVersionDratefen(reader.Value)
+                                        ElseIf elementName = "url" Then
+                                            url = reader.Value
+                                        End If
                                     End If
                                 End If
-                            End If
-                        End While
-                    End If
-                    reader.Close()
+                            End While
+                        End If
+                        reader.Close()
+                    End Using
                     If versione.StartsWith("V") Then
                         Exit For
                     End If
@@ -166,9 +167,11 @@ Public Class frmDatastore
             'recupero versione esecuzione 
             Dim versCorr As Version = System.Reflection.Assembly.GetExecutingAssembly().GetName().Version
 
-            ' If every attempt failed, vServerRead is still Nothing. Version.CompareTo(Nothing)
-            ' returns a positive value, so this takes the up-to-date branch.
-            If versCorr.CompareTo(vServerRead) < 0 Then
+            ' If every attempt failed, vServerRead is still Nothing and the check is reported as
+            ' failed.
+            If vServerRead Is Nothing Then
+                mostraMsg(My.Resources.Resources.Aggiornamento, frmVisualizzaMessaggio.ModoErrore)
+            ElseIf versCorr.CompareTo(vServerRead) < 0 Then
                 'la versione corrente è piu bassa è possibile fare l'aggiornamento
                 If mostraMsg(My.Resources.Resources.nuovaVersione, frmVisualizzaMessaggio.ModoRichiesta) Then
                     ' Only http and https addresses are handed to Process.Start, which otherwise
