@@ -49,12 +49,13 @@ Public Class frmReport
             ' file at that path.
             Dim bytes() As Byte = Me.ReportViewer1.LocalReport.Render("PDF", Nothing, mimeType, encoding, extension, streamIds, warnings)
 
-            Dim fs As New System.IO.FileStream(SaveFileDialog.FileName, IO.FileMode.Create)
+            Using fs As New System.IO.FileStream(SaveFileDialog.FileName, IO.FileMode.Create)
 
             fs.Write(bytes, 0, bytes.Length)
-            fs.Close()
+            End Using
            End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
@@ -63,7 +64,9 @@ Public Class frmReport
         If CInt(SplitContainer1.Height) > 40 Then
             ' Keeps the button strip 80 px tall under the viewer. For example, a height of 361
             ' puts the splitter at 281.
-            SplitContainer1.SplitterDistance = SplitContainer1.Height - 80
+            If SplitContainer1.Height - 80 >= SplitContainer1.Panel1MinSize Then
+                SplitContainer1.SplitterDistance = SplitContainer1.Height - 80
+            End If
         Else
             SplitContainer1.SplitterDistance = 80
         End If
