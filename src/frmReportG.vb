@@ -70,21 +70,24 @@ Public Class frmReportG
                                                      Nothing, Nothing, Nothing, Nothing, _
                                                      Nothing)
                 ' FileMode.Create replaces an existing file.
-                Dim stream As New FileStream(sfd.FileName, FileMode.Create)
-                stream.Write(Bytes, 0, Bytes.Length)
-                stream.Close()
+                Using stream As New FileStream(sfd.FileName, FileMode.Create)
+                    stream.Write(Bytes, 0, Bytes.Length)
+                    stream.Close()
+                End Using
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
     Private Sub frmReport_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
-        If Me.SplitContainer1.Height > 40 Then
+        If Me.SplitContainer1.Height - 80 >= Me.SplitContainer1.Panel1MinSize AndAlso _
+           80 - Me.SplitContainer1.SplitterWidth >= Me.SplitContainer1.Panel2MinSize Then
             ' Leaves the bottom pane 80 pixels high for the buttons; a height of 361 puts the
             ' splitter at 281.
             Me.SplitContainer1.SplitterDistance = Me.SplitContainer1.Height - 80
-        Else
+        ElseIf 80 >= Me.SplitContainer1.Panel1MinSize AndAlso _
+           Me.SplitContainer1.Height - 80 - Me.SplitContainer1.SplitterWidth >= Me.SplitContainer1.Panel2MinSize Then
             Me.SplitContainer1.SplitterDistance = 80
         End If
         ' Centres the buttons: (798 - 379) / 2 = 209.5, which rounds to 210.
