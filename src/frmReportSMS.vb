@@ -42,19 +42,21 @@ Public Class frmReportSMS
             extension = Nothing
 
             streamBytes = ReportViewer1.LocalReport.Render("PDF", Nothing, Mimetype, encoding, extension, filenames, warnings)
-            Dim fs As New FileStream(SFD.FileName, FileMode.Create)
-            fs.Write(streamBytes, 0, streamBytes.Length)
-            fs.Close()
+            Using fs As New FileStream(SFD.FileName, FileMode.Create)
+                fs.Write(streamBytes, 0, streamBytes.Length)
+                fs.Close()
+            End Using
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
     Private Sub frmReport_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Resize
-        If SplitContainer1.Height > 40 Then
+        If SplitContainer1.Height - 80 >= SplitContainer1.Panel1MinSize AndAlso SplitContainer1.Panel2MinSize <= 80 Then
             ' This keeps the button strip 80 pixels tall: a height of 361 puts the splitter at
             ' 281.
             SplitContainer1.SplitterDistance = SplitContainer1.Height - 80
-        Else
+        ElseIf SplitContainer1.Height - SplitContainer1.Panel2MinSize >= 80 AndAlso SplitContainer1.Panel1MinSize <= 80 Then
             SplitContainer1.SplitterDistance = 80
         End If
         ' This centres the buttons. For 798 - 379 the half is 209.5, which rounds to 210.
