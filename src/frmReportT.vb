@@ -38,20 +38,24 @@ Public Class frmReportT
                 bytes = ReportViewer1.LocalReport.Render("PDF", Nothing, mimeType, encoding, extension, streamids, warnings)
 
                 ' FileMode.Create overwrites an existing file of that name.
-                Dim fs As New System.IO.FileStream(SalvaFile.FileName, System.IO.FileMode.Create)
-                fs.Write(bytes, 0, bytes.Length)
-                fs.Close()
+                Using fs As New System.IO.FileStream(SalvaFile.FileName, System.IO.FileMode.Create)
+                    fs.Write(bytes, 0, bytes.Length)
+                    fs.Close()
+                End Using
             End If
         Catch Ex As Exception
-
+            MessageBox.Show(Ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     Private Sub frmReport_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
-        If Me.SplitContainer1.Height > 40 Then
-            ' Keeps the bottom pane 80 pixels tall; at the designer height of 361 this gives 281.
-            Me.SplitContainer1.SplitterDistance = Me.SplitContainer1.Height - 80
-        Else
-            Me.SplitContainer1.SplitterDistance = 80
+        Dim maxDist As Integer = Me.SplitContainer1.Height - Me.SplitContainer1.Panel2MinSize - Me.SplitContainer1.SplitterWidth
+        If maxDist >= Me.SplitContainer1.Panel1MinSize Then
+            If Me.SplitContainer1.Height > 40 Then
+                ' Keeps the bottom pane 80 pixels tall; at the designer height of 361 this gives 281.
+                Me.SplitContainer1.SplitterDistance = Math.Min(Math.Max(Me.SplitContainer1.Height - 80, Me.SplitContainer1.Panel1MinSize), maxDist)
+            Else
+                Me.SplitContainer1.SplitterDistance = Math.Min(Math.Max(80, Me.SplitContainer1.Panel1MinSize), maxDist)
+            End If
         End If
         ' Centers the buttons horizontally, e.g. (798 - 379) / 2 = 209.
         Me.Panel1.Location = New Point(CInt((Me.SplitContainer1.Panel2.Width - Me.Panel1.Width) / 2), Me.Panel1.Location.Y)
