@@ -20,6 +20,7 @@ Public Class frmSelezioneLinguaggio
     End Sub
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
+        If cmbL.SelectedIndex < 0 Then Return
         Me.Hide()
 
         cultIndex = cmbL.SelectedIndex
