@@ -48,16 +48,18 @@ Public Class frmVisualizzaLog
     End Sub
 
     ''' <summary>
-    ''' Closing is cancelled so the logger and its buffer survive; the menu check follows the
+    ''' Closing by the user is cancelled so the logger and its buffer survive; the menu check follows the
     ''' visibility.
     ''' </summary>
     Private Sub frmVisualizzaLog_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         'Questa è la chiusura del Form quindi viene   
         'nascosto al posto di esser chiuso.  
-        e.Cancel = True
-        Me.Hide()
-        frmDatastore.LoggerToolStripMenuItem.Checked = False
+        If e.CloseReason = CloseReason.UserClosing Then
+            e.Cancel = True
+            Me.Hide()
+            frmDatastore.LoggerToolStripMenuItem.Checked = False
+        End If
 
 
     End Sub
