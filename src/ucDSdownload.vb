@@ -201,12 +201,12 @@ Public Class ucDSdownload
 #End Region
 
     Private Sub avviaAutomatico()
-        stato = statoDSdwn.AvvioAutomatico
-        setAvviato(True)
         prj = New clsProgetto
         If prj.load(progettoSelezionato) Then
             sched = New clsSchedulerDS(prj)
             If sched.init Then
+                stato = statoDSdwn.AvvioAutomatico
+                setAvviato(True)
                 'parto col timer che interass
             Else
                 'msg errore
