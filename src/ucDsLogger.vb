@@ -18,7 +18,7 @@ Public Class ucDsLogger
 
     Public Sub addLog(ByVal ts As DateTime, ByVal msg As String)
         Try
-            mLog.addEvent(msg)
+            mLog.addEvent(ts, msg)
             aggiorna()
         Catch ex As Exception
 

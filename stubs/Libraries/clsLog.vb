@@ -14,7 +14,10 @@ Namespace Controlli
         End Sub
 
         Public Sub addEvent(ByVal msg As String)
-            Dim t As DateTime = Now
+            addEvent(Now, msg)
+        End Sub
+
+        Public Sub addEvent(ByVal t As DateTime, ByVal msg As String)
             SyncLock Me
                 Dim i As Integer = (first + count) Mod ts.Length
                 ts(i) = t
