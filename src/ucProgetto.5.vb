@@ -13,10 +13,12 @@ Partial Public Class ucProgetto
         ofd.InitialDirectory = prj.workingdir
 
         If ofd.ShowDialog() = DialogResult.OK Then
-            ' The file name is recorded before loading. On failure the handler exits and leaves
-            ' the page state unchanged.
+            ' The file name is recorded before loading. On failure the previous name is put back, and
+            ' the handler exits and leaves the page state unchanged.
+            Dim filenamePrecedente As String = prj.filename
             prj.filename = ofd.FileName
             If Not prj.load(ofd.FileName) Then
+                prj.filename = filenamePrecedente
                 frmDatastore.mostraMsg(My.Resources.CFG_erroreCaricaProgetto, frmVisualizzaMessaggio.ModoErrore)
                 Exit Sub
             End If
@@ -861,6 +863,7 @@ Partial Public Class ucProgetto
         Dim stazione As New clsRTUds()
 
         If Not stazione.load(prj.stazioniPath(mappaListaStazioni(lvStazioni.SelectedIndices(0)))) Then
+            Exit Sub
         End If
         copyFromStaz(stazione)
 

@@ -264,6 +264,7 @@ Partial Public Class ucProgetto
         copyToPrj()
         Dim stazione As New clsRTUds
         If Not stazione.load(prj.stazioniPath(mappaListaStazioni(Me.lvStazioni.SelectedIndices(0)))) Then
+            Exit Sub
         End If
         copyFromStaz(stazione)
         mOperazioniProgetto.setStazione(Me.mappaListaStazioni(Me.lvStazioni.SelectedIndices(0)))
