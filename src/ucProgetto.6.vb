@@ -16,12 +16,12 @@ Partial Public Class ucProgetto
                     ' "C:\W" and "D:\old\dep.db" give "C:\W\dep.db".
                     fn = Path.Combine(txtWorkingDir.Text, System.IO.Path.GetFileName(prj.namedb))
                     Try
-                        ' If the move throws, the error is ignored and the steps below run anyway.
+                        ' If the move throws, the database field keeps its old path.
                         File.Move(prj.namedb, fn)
+                        Me.txtDB.Text = fn
                     Catch ex As Exception
 
                     End Try
-                    Me.txtDB.Text = fn
                 End If
                 ' sposto le RTU
                 Dim i As Integer
@@ -30,30 +30,30 @@ Partial Public Class ucProgetto
                     fs = Path.Combine(txtWorkingDir.Text, System.IO.Path.GetFileName(prj.stazioniPath(i)))
                     Try
                         File.Move(prj.stazioniPath(i), fs)
+                        ' The stored path is switched to the new folder only when the move above
+                        ' succeeds.
+                        prj.stazioniPath(i) = fs
                     Catch ex As Exception
 
                     End Try
-                    ' The stored path is switched to the new folder whether or not the move above
-                    ' succeeded.
-                    prj.stazioniPath(i) = fs
                 Next
 
             End If
             ' leggo i valori dall'interfaccia grafica
             Me.copyToPrj()
-            ' cancello lo vecchio .prjds
-            If Me.progettoNomeEdit <> prj.filename Then
-                Try
-                    File.Delete(progettoNomeEdit)
-                Catch ex As Exception
-
-                End Try
-            End If
             ' salvo il progetto su nuovo file
             If Not prj.save(prj.filename, frmDatastore.cult) Then
                 frmDatastore.mostraMsg(My.Resources.CFG_erroreSalvareProgetto, frmVisualizzaMessaggio.ModoErrore)
                 Return False
             Else
+                ' cancello lo vecchio .prjds
+                If Not String.Equals(Me.progettoNomeEdit, prj.filename, StringComparison.OrdinalIgnoreCase) Then
+                    Try
+                        File.Delete(progettoNomeEdit)
+                    Catch ex As Exception
+
+                    End Try
+                End If
                 changePrj = False
                 Return True      'prj.save ha salvato anche tutti gli oggetti
             End If
@@ -71,10 +71,10 @@ Partial Public Class ucProgetto
                     fn = Path.Combine(txtWorkingDir.Text, System.IO.Path.GetFileName(prj.namedb))
                     Try
                         File.Move(prj.namedb, fn)
+                        Me.txtDB.Text = fn
                     Catch ex As Exception
 
                     End Try
-                    Me.txtDB.Text = fn
                 End If
                 ' sposto le RTU
                 Dim i As Integer
@@ -83,10 +83,10 @@ Partial Public Class ucProgetto
                     fs = Path.Combine(txtWorkingDir.Text, System.IO.Path.GetFileName(prj.stazioniPath(i)))
                     Try
                         File.Move(prj.stazioniPath(i), fs)
+                        prj.stazioniPath(i) = fs
                     Catch ex As Exception
 
                     End Try
-                    prj.stazioniPath(i) = fs
                 Next
             End If
             ' leggo i valori dall'interfaccia grafica
@@ -98,18 +98,6 @@ Partial Public Class ucProgetto
             stazfn = Path.Combine(prj.workingdir, txtStazioneNome.Text & ".urtu")
             Dim staz As New clsRTUds
             Me.copyToStaz(staz)
-            ' se ho cambiato nome stazione, aggiorno il file
-            If modificaStazione And txtStazioneNome.Text <> stazioneNomeEdit Then
-                ' After a rename, the old entry and its file are dropped. modificaStazione is then
-                ' cleared so that the station is added below under its new path.
-                prj.removeStazione(Me.stazioneNomeEdit)
-                Try
-                    File.Delete(Path.Combine(prj.workingdir, Me.stazioneNomeEdit & ".urtu"))
-                Catch ex As Exception
-
-                End Try
-                modificaStazione = False
-            End If
             ' la salvo in locale su file
             If Not staz.save(stazfn, frmDatastore.cult) Then
                 frmDatastore.mostraMsg(My.Resources.CFG_erroreSalvareStazione, frmVisualizzaMessaggio.ModoErrore)
@@ -125,21 +113,35 @@ Partial Public Class ucProgetto
                 Return False
             End If
 
+            ' se ho cambiato nome stazione, aggiorno il file
+            If modificaStazione And txtStazioneNome.Text <> stazioneNomeEdit Then
+                ' After a rename, the old entry and its file are dropped once the new file is saved.
+                ' modificaStazione is then cleared so that the station is added below under its new path.
+                prj.removeStazione(Me.stazioneNomeEdit)
+                If Not String.Equals(Path.Combine(prj.workingdir, Me.stazioneNomeEdit & ".urtu"), stazfn, StringComparison.OrdinalIgnoreCase) Then
+                    Try
+                        File.Delete(Path.Combine(prj.workingdir, Me.stazioneNomeEdit & ".urtu"))
+                    Catch ex As Exception
+
+                    End Try
+                End If
+                modificaStazione = False
+            End If
             ' se è una nuova stazione, la aggiungo al progetto
             If Not modificaStazione Then prj.addStazionePath(stazfn)
 
+            ' salvo il progetto
+            If Not prj.save(prj.filename, frmDatastore.cult) Then
+                frmDatastore.mostraMsg(My.Resources.CFG_erroreSalvareStazione, frmVisualizzaMessaggio.ModoErrore)
+                Return False
+            End If
             ' cancello il vecchio .prjds
-            If Me.progettoNomeEdit <> prj.filename Then
+            If Not String.Equals(Me.progettoNomeEdit, prj.filename, StringComparison.OrdinalIgnoreCase) Then
                 Try
                     File.Delete(progettoNomeEdit)
                 Catch ex As Exception
 
                 End Try
-            End If
-            ' salvo il progetto
-            If Not prj.save(prj.filename, frmDatastore.cult) Then
-                frmDatastore.mostraMsg(My.Resources.CFG_erroreSalvareStazione, frmVisualizzaMessaggio.ModoErrore)
-                Return False
             End If
 
             ' caricare l'intero progetto elimina la stazione corrente
