@@ -543,6 +543,24 @@ Partial Public Class ucProgetto
             Case 8  ' ogni 8 giorni
                 timeStazioneTMR1.Value = New Date(2000, 1, 1, 8, timeStazioneTMR1.Value.Minute, 0)
         End Select
+        Select Case cmbStazioneTMR2.SelectedIndex
+            Case 1  ' ogni ora
+                timeStazioneTMR2.Value = New Date(2000, 1, 1, timeStazioneTMR2.Value.Hour, 1, 0)
+            Case 2  ' ogni 2 ore
+                timeStazioneTMR2.Value = New Date(2000, 1, 1, timeStazioneTMR2.Value.Hour, 2, 0)
+            Case 3  ' ogni 4 ore
+                timeStazioneTMR2.Value = New Date(2000, 1, 1, timeStazioneTMR2.Value.Hour, 4, 0)
+            Case 4  ' ogni 8 ore
+                timeStazioneTMR2.Value = New Date(2000, 1, 1, timeStazioneTMR2.Value.Hour, 8, 0)
+            Case 5  ' ogni giorno
+                timeStazioneTMR2.Value = New Date(2000, 1, 1, 1, timeStazioneTMR2.Value.Minute, 0)
+            Case 6  ' ogni 2 giorni
+                timeStazioneTMR2.Value = New Date(2000, 1, 1, 2, timeStazioneTMR2.Value.Minute, 0)
+            Case 7  ' ogni 4 giorni
+                timeStazioneTMR2.Value = New Date(2000, 1, 1, 4, timeStazioneTMR2.Value.Minute, 0)
+            Case 8  ' ogni 8 giorni
+                timeStazioneTMR2.Value = New Date(2000, 1, 1, 8, timeStazioneTMR2.Value.Minute, 0)
+        End Select
     End Sub
 
 
