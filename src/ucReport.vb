@@ -198,14 +198,17 @@ Public Class ucReport
         Next
         Dim sel As New frmSelezioneReport(n(0), n(1), n(2), n(3), n(4), n(5), n(6), n(7))
         sel.ShowDialog()
-        Dim f As Form = formReport(sel.scelta)
-        If f IsNot Nothing Then f.ShowDialog()
+        Using f As Form = formReport(sel.scelta)
+            If f IsNot Nothing Then f.ShowDialog()
+        End Using
+        sel.Dispose()
     End Sub
 
     Private Sub btnReportCompleto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReportCompleto.Click
         creaReport(leggiTracce())
-        Dim f As New frmReport(ds, ds2, im, im2)
-        f.ShowDialog()
+        Using f As New frmReport(ds, ds2, im, im2)
+            f.ShowDialog()
+        End Using
     End Sub
 
     ''' <summary>

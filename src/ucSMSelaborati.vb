@@ -86,7 +86,8 @@ Public Class ucSMSelaborati
         Dim rowTit(0) As Object
         rowTit(0) = My.Resources.RP_SMS_RICEVUTI
         dsTit.DataTable1.Rows.Add(rowTit)
-        Dim f As New frmReportSMS(dsSMS, dsTit)
-        f.ShowDialog()
+        Using f As New frmReportSMS(dsSMS, dsTit)
+            f.ShowDialog()
+        End Using
     End Sub
 End Class
