@@ -131,6 +131,7 @@ Public Class ucSMSnonGestiti
                 ds.rielaboraSMS(Me.sms(Me.selectedSMS), frm.getSMS)
                 Me.init()
             End If
+            frm.Dispose()
 
         End Sub
 
