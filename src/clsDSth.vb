@@ -466,7 +466,7 @@ Public Class clsDSth
         Try
             Dim dat As String
             Dim tim As String
-            Dim apps() As String = New String(1) {}
+            Dim apps() As String
             apps = Split(ts, ",")
             tim = apps(1).Substring(0, 8)
             dat = Format(CDate(apps(0).Substring(1)), "yy/MM/dd")

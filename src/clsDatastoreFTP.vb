@@ -43,7 +43,6 @@ Public Class clsDatastoreFTP
         subj = IO.Path.GetFileName(fn)
         ' Removing the download prefix leaves the name starting with the unit code.
         subj = subj.Substring(pfix.Length)
-        sarr = New String() {}
         sarr = System.IO.File.ReadAllLines(fn)
         body = New ArrayList(sarr.Length)
         col = sarr.Length - 1

@@ -31,7 +31,6 @@ Public Class clsModbusGP
     Public Function read_machine_id(ByRef mid As Integer) As Boolean
         Try
             Dim v() As Integer
-            v = New Integer() {}
             v = mModbus.Read_Holding_Registers(0, 1)
             If v.Length = 1 Then
                 ' The ID is the high byte of register 0, so &H1207 gives &H12.
@@ -49,7 +48,6 @@ Public Class clsModbusGP
     Public Function read_AIN1(ByRef ain1 As Double) As Boolean
         Try
             Dim v() As Integer
-            v = New Integer() {}
             v = mModbus.Read_Holding_Registers(2, 1)
             If v.Length = 1 Then
                 ain1 = mGP.scaling1(v(0))
@@ -66,7 +64,6 @@ Public Class clsModbusGP
     Public Function read_AIN2(ByRef ain2 As Double) As Boolean
         Try
             Dim v() As Integer
-            v = New Integer() {}
             v = mModbus.Read_Holding_Registers(3, 1)
             If v.Length = 1 Then
                 ain2 = mGP.scaling2(v(0))
@@ -83,7 +80,6 @@ Public Class clsModbusGP
     Public Function read_Stato(ByRef st As Long) As Boolean
         Try
             Dim v() As Integer
-            v = New Integer() {}
             v = mModbus.Read_Holding_Registers(4, 2)
             If v.Length = 2 Then
                 ' Register 4 is the low word and register 5 the high word.
@@ -102,7 +98,6 @@ Public Class clsModbusGP
     Public Function read_Tensione_Batteria(ByRef vbat As Double) As Boolean
         Try
             Dim v() As Integer
-            v = New Integer() {}
             v = mModbus.Read_Holding_Registers(6, 1)
             If v.Length = 1 Then
                 ' The raw value is in tenths, so 125 gives 12.5.
@@ -120,7 +115,6 @@ Public Class clsModbusGP
     Public Function read_Temperatura(ByRef temp As Double) As Boolean
         Try
             Dim v() As Integer
-            v = New Integer() {}
             v = mModbus.Read_Holding_Registers(7, 1)
             If v.Length = 1 Then
                 ' The raw value is in tenths, so 215 gives 21.5.
@@ -139,7 +133,6 @@ Public Class clsModbusGP
         Try
             If n < 0 Or n > 3 Then Return False
             Dim v() As Integer
-            v = New Integer() {}
             ' Counter n uses register 8 + 2n for the low word and 9 + 2n for the high word. For
             ' example, n = 1 reads registers 10 and 11.
             v = mModbus.Read_Holding_Registers(8 + n * 2, 2)
@@ -158,7 +151,6 @@ Public Class clsModbusGP
     Public Function read_File0_Flash_Data_Size(ByRef size As Integer) As Boolean
         Try
             Dim v() As Integer
-            v = New Integer() {}
             v = mModbus.Read_Holding_Registers(16, 1)
             If v.Length = 1 Then
                 size = v(0)
@@ -175,7 +167,6 @@ Public Class clsModbusGP
     Public Function read_File1_Flash_Data_Size(ByRef size As Integer) As Boolean
         Try
             Dim v() As Integer
-            v = New Integer() {}
             v = mModbus.Read_Holding_Registers(17, 1)
             If v.Length = 1 Then
                 size = v(0)
@@ -192,7 +183,6 @@ Public Class clsModbusGP
     Public Function read_GSM_CME_Error(ByRef err As Integer) As Boolean
         Try
             Dim v() As Integer
-            v = New Integer() {}
             v = mModbus.Read_Holding_Registers(18, 1)
             If v.Length = 1 Then
                 err = v(0)
@@ -210,7 +200,6 @@ Public Class clsModbusGP
     Public Function read_GSM_CMS_Error(ByRef err As Integer) As Boolean
         Try
             Dim v() As Integer
-            v = New Integer() {}
             v = mModbus.Read_Holding_Registers(19, 1)
             If v.Length = 1 Then
                 err = v(0)
@@ -228,7 +217,6 @@ Public Class clsModbusGP
     Public Function read_Codice_Fornitore(ByRef cod As Integer) As Boolean
         Try
             Dim v() As Integer
-            v = New Integer() {}
             v = mModbus.Read_Holding_Registers(100, 1)
             If v.Length = 1 Then
                 cod = v(0)
@@ -245,7 +233,6 @@ Public Class clsModbusGP
     Public Function read_Versione_Firmware(ByRef fw As Integer) As Boolean
         Try
             Dim v() As Integer
-            v = New Integer() {}
             v = mModbus.Read_Holding_Registers(101, 1)
             If v.Length = 1 Then
                 fw = v(0)
@@ -263,7 +250,6 @@ Public Class clsModbusGP
     Public Function read_Build_Firmware(ByRef build As Integer) As Boolean
         Try
             Dim v() As Integer
-            v = New Integer() {}
             v = mModbus.Read_Holding_Registers(102, 1)
             If v.Length = 1 Then
                 build = v(0)
@@ -280,7 +266,6 @@ Public Class clsModbusGP
     Public Function read_Giorni_di_Funzionamento(ByRef giorni As Integer) As Boolean
         Try
             Dim v() As Integer
-            v = New Integer() {}
             v = mModbus.Read_Holding_Registers(103, 1)
             If v.Length = 1 Then
                 giorni = v(0)
@@ -297,7 +282,6 @@ Public Class clsModbusGP
     Public Function read_Stato_Operativo(ByRef st As Integer) As Boolean
         Try
             Dim v() As Integer
-            v = New Integer() {}
             v = mModbus.Read_Holding_Registers(104, 1)
             If v.Length = 1 Then
                 st = v(0)
@@ -318,7 +302,6 @@ Public Class clsModbusGP
             Dim v() As Byte
             Dim vw(0) As Integer
             vw(0) = cmd
-            v = New Byte() {}
             v = mModbus.Write_Multiple_Register(105, 1, vw)
             If v.Length > 0 Then
                 Return True
@@ -337,7 +320,6 @@ Public Class clsModbusGP
             Dim v() As Byte
             Dim vw(0) As Integer
             vw(0) = &HD000
-            v = New Byte() {}
             v = mModbus.Write_Multiple_Register(1042, 1, vw)
             If v.Length > 0 Then
                 Return True
@@ -354,7 +336,6 @@ Public Class clsModbusGP
     Public Function read_Flags() As Boolean
         Try
             Dim v() As Integer
-            v = New Integer() {}
             v = mModbus.Read_Holding_Registers(106, 1)
             If v.Length = 1 Then
                 mGP.GSMen = (v(0) And 1) <> 0
@@ -379,7 +360,7 @@ Public Class clsModbusGP
             If mGP.pinEn Then v(0) = v(0) Or 2
             If mGP.csEn Then v(0) = v(0) Or 4
             If mGP.tipoBat Then v(0) = v(0) Or 8
-            Dim vr() As Byte = New Byte() {}
+            Dim vr() As Byte
             vr = mModbus.Write_Multiple_Register(106, 1, v)
             If vr.Length > 0 Then
                 Return True
@@ -395,7 +376,6 @@ Public Class clsModbusGP
     Public Function read_Codici() As Boolean
         Try
             Dim v() As Integer
-            v = New Integer() {}
             v = mModbus.Read_Holding_Registers(107, 2)
             If v.Length = 2 Then
                 ' Codes are kept as hexadecimal text. A register value of 4660 becomes "1234", in
@@ -416,7 +396,7 @@ Public Class clsModbusGP
         Try
             ' Text that is not valid hexadecimal throws FormatException and returns False.
             Dim v() As Integer = New Integer() {Convert.ToInt32(mGP.codRTU, 16), Convert.ToInt32(mGP.codLoc, 16)}
-            Dim vr() As Byte = New Byte() {}
+            Dim vr() As Byte
             vr = mModbus.Write_Multiple_Register(107, 2, v)
             If vr.Length > 0 Then
                 Return True
@@ -432,7 +412,6 @@ Public Class clsModbusGP
     Public Function read_Modbus() As Boolean
         Try
             Dim v() As Integer
-            v = New Integer() {}
             v = mModbus.Read_Holding_Registers(109, 2)
             If v.Length = 2 Then
                 mGP.addrModbus = v(0)
@@ -453,7 +432,7 @@ Public Class clsModbusGP
     Public Function write_Modbus() As Boolean
         Try
             Dim v() As Integer = New Integer() {mGP.addrModbus, mGP.parityModbus * &H100 + mGP.baudModbus}
-            Dim vr() As Byte = New Byte() {}
+            Dim vr() As Byte
             vr = mModbus.Write_Multiple_Register(109, 2, v)
             If vr.Length > 0 Then
                 Return True
@@ -469,7 +448,6 @@ Public Class clsModbusGP
     Public Function read_VBAT_Soglia() As Boolean
         Try
             Dim v() As Integer
-            v = New Integer() {}
             v = mModbus.Read_Holding_Registers(111, 1)
             If v.Length = 1 Then
                 ' The value is in tenths, so 126 reads as 12.6.
@@ -488,7 +466,7 @@ Public Class clsModbusGP
         Try
             ' The threshold is stored in tenths. CInt rounds halves to even, so 12.25 becomes 122.
             Dim v() As Integer = New Integer() {CInt(mGP.sogliaBat * 10)}
-            Dim vr() As Byte = New Byte() {}
+            Dim vr() As Byte
             vr = mModbus.Write_Multiple_Register(111, 1, v)
             If vr.Length > 0 Then
                 Return True
@@ -504,7 +482,6 @@ Public Class clsModbusGP
     Public Function read_Ingressi_Digitali() As Boolean
         Try
             Dim v() As Integer
-            v = New Integer() {}
             v = mModbus.Read_Holding_Registers(1000, 1)
             If v.Length = 1 Then
                 mGP.CIDtempoIsteresiCommutazioneOnOff = v(0) Mod &H100
@@ -524,7 +501,7 @@ Public Class clsModbusGP
             ' Bits 8-11 are always set on write. The value must fit in the low byte, since the
             ' read keeps only v(0) Mod &H100.
             v(0) = v(0) Or &HF00
-            Dim vr() As Byte = New Byte() {}
+            Dim vr() As Byte
             vr = mModbus.Write_Multiple_Register(1000, 1, v)
             If vr.Length > 0 Then
                 Return True
@@ -540,7 +517,6 @@ Public Class clsModbusGP
     Public Function read_Ingressi_Analogici() As Boolean
         Try
             Dim v() As Integer
-            v = New Integer() {}
             v = mModbus.Read_Holding_Registers(1001, 4)
             If v.Length = 4 Then
                 ' Register 1001 holds the pre-power-on time in its low byte and the control and
@@ -596,7 +572,7 @@ Public Class clsModbusGP
             Else
                 v(3) = mGP.CIAch2fs
             End If
-            Dim vr() As Byte = New Byte() {}
+            Dim vr() As Byte
             vr = mModbus.Write_Multiple_Register(1001, 4, v)
             If vr.Length > 0 Then
                 Return True
@@ -613,7 +589,6 @@ Public Class clsModbusGP
     Public Function read_Uscite_Digitali() As Boolean
         Try
             Dim v() As Integer
-            v = New Integer() {}
             v = mModbus.Read_Holding_Registers(1005, 1)
             If v.Length = 1 Then
                 mGP.CODdurataImpulso = v(0) Mod &H100
@@ -631,7 +606,7 @@ Public Class clsModbusGP
     Public Function write_Uscite_Digitali() As Boolean
         Try
             Dim v() As Integer = New Integer() {mGP.CODdurataImpulso}
-            Dim vr() As Byte = New Byte() {}
+            Dim vr() As Byte
             vr = mModbus.Write_Multiple_Register(1005, 1, v)
             If vr.Length > 0 Then
                 Return True
@@ -647,7 +622,6 @@ Public Class clsModbusGP
     Public Function read_Soglie_Analogiche() As Boolean
         Try
             Dim v() As Integer
-            v = New Integer() {}
             v = mModbus.Read_Holding_Registers(1006, 5)
             If v.Length = 5 Then
                 mGP.CIAtempoIsteresiSoglie = v(0) Mod &H100
@@ -677,7 +651,7 @@ Public Class clsModbusGP
             v(2) = mGP.antiScaling2(mGP.CIAch2smax)
             v(3) = mGP.antiScaling1(mGP.CIAch1smin)
             v(4) = mGP.antiScaling2(mGP.CIAch2smin)
-            Dim vr() As Byte = New Byte() {}
+            Dim vr() As Byte
             vr = mModbus.Write_Multiple_Register(1006, 5, v)
             If vr.Length > 0 Then
                 Return True
@@ -693,7 +667,6 @@ Public Class clsModbusGP
     Public Function read_Soglie_Totalizzatori() As Boolean
         Try
             Dim v() As Integer
-            v = New Integer() {}
             v = mModbus.Read_Holding_Registers(1011, 17)
             If v.Length = 17 Then
                 mGP.INT_AIN1_En = (v(0) And &H10) <> 0
@@ -751,7 +724,7 @@ Public Class clsModbusGP
             v(14) = CInt(mGP.TOT3soglia2 \ &H10000)
             v(15) = CInt(mGP.TOT4soglia2 Mod &H10000)
             v(16) = CInt(mGP.TOT4soglia2 \ &H10000)
-            Dim vr() As Byte = New Byte() {}
+            Dim vr() As Byte
             vr = mModbus.Write_Multiple_Register(1011, 17, v)
             If vr.Length > 0 Then
                 Return True
@@ -768,7 +741,6 @@ Public Class clsModbusGP
         Try
             Dim v() As Integer
             Dim j, i, k As Integer
-            v = New Integer() {}
             ' The twelve registers are laid out as follows. FSM j uses v(2j) for events 0-15 and
             ' v(2j + 1) for events 16-31. SMS enables are in v(8)-v(9) and record enables in
             ' v(10)-v(11), again with the lower register covering events 0-15.
@@ -854,7 +826,7 @@ Public Class clsModbusGP
                 If mGP.record_Evento(i + 16) Then v(11) = v(11) Or k
             Next
 
-            Dim vr() As Byte = New Byte() {}
+            Dim vr() As Byte
             vr = mModbus.Write_Multiple_Register(1028, 12, v)
             If vr.Length > 0 Then
                 Return True
@@ -979,7 +951,6 @@ Public Class clsModbusGP
     Public Function read_Timer_Secondi() As Boolean
         Try
             Dim v() As Integer
-            v = New Integer() {}
             v = mModbus.Read_Holding_Registers(1043, 1)
             If v.Length = 1 Then
                 mGP.TMRsecondi = v(0)
@@ -996,7 +967,7 @@ Public Class clsModbusGP
     Public Function write_Timer_Secondi() As Boolean
         Try
             Dim v() As Integer = New Integer() {mGP.TMRsecondi}
-            Dim vr() As Byte = New Byte() {}
+            Dim vr() As Byte
             vr = mModbus.Write_Multiple_Register(1043, 1, v)
             If vr.Length > 0 Then
                 Return True
@@ -1013,7 +984,6 @@ Public Class clsModbusGP
     Public Function read_Integratori_Analogici() As Boolean
         Try
             Dim v() As Integer
-            v = New Integer() {}
             v = mModbus.Read_Holding_Registers(1044, 4)
             If v.Length = 4 Then
                 mGP.INTSogliaAIN1 = CLng(v(1)) * &H10000 + v(0)
@@ -1044,7 +1014,7 @@ Public Class clsModbusGP
             vw(3) = CInt(c \ &H10000)
 
 
-            Dim vr() As Byte = New Byte() {}
+            Dim vr() As Byte
             vr = mModbus.Write_Multiple_Register(1044, 4, vw)
             If vr.Length > 0 Then
                 Return True
@@ -1061,7 +1031,6 @@ Public Class clsModbusGP
     Public Function read_Timer1_2() As Boolean
         Try
             Dim v() As Integer
-            v = New Integer() {}
             v = mModbus.Read_Holding_Registers(1048, 2)
             If v.Length = 2 Then
                 ' Hour in bits 8-12 and minute in bits 0-5; decodeTmr reads the mode from the flag
@@ -1092,7 +1061,7 @@ Public Class clsModbusGP
             encodeTmr(v(0), mGP.TMR1mode)
             encodeTmr(v(1), mGP.TMR2mode)
 
-            Dim vr() As Byte = New Byte() {}
+            Dim vr() As Byte
             ' v has four elements, but a count of 2 sends only v(0) and v(1).
             vr = mModbus.Write_Multiple_Register(1048, 2, v)
             If vr.Length > 0 Then
@@ -1109,7 +1078,6 @@ Public Class clsModbusGP
     Public Function read_Modem_GSM() As Boolean
         Try
             Dim v() As Integer
-            v = New Integer() {}
             v = mModbus.Read_Holding_Registers(2000, 4)
             If v.Length = 4 Then
                 mGP.oraAcc = New Date(2000, 1, 1, v(0) \ &H100, v(0) Mod &H100, 0)
@@ -1136,7 +1104,7 @@ Public Class clsModbusGP
             v(2) = mGP.freqAcc
             v(3) = mGP.freqInvio
 
-            Dim vr() As Byte = New Byte() {}
+            Dim vr() As Byte
             vr = mModbus.Write_Multiple_Register(2000, 4, v)
             If vr.Length > 0 Then
                 Return True
@@ -1153,7 +1121,6 @@ Public Class clsModbusGP
     Public Function read_Modem_GSM_PIN() As Boolean
         Try
             Dim v() As Integer
-            v = New Integer() {}
             v = mModbus.Read_Holding_Registers(2004, 4)
             If v.Length = 4 Then
                 mGP.pin = toStr(v)
@@ -1172,7 +1139,7 @@ Public Class clsModbusGP
             ' Four registers hold at most eight characters. A longer PIN throws and returns False.
             Dim v() As Integer = New Integer(3) {}
             antiToStr(v, mGP.pin)
-            Dim vr() As Byte = New Byte() {}
+            Dim vr() As Byte
             vr = mModbus.Write_Multiple_Register(2004, 4, v)
             If vr.Length > 0 Then
                 Return True
@@ -1188,7 +1155,6 @@ Public Class clsModbusGP
     Public Function read_Modem_GSM_CentroServizi() As Boolean
         Try
             Dim v() As Integer
-            v = New Integer() {}
             v = mModbus.Read_Holding_Registers(2008, 9)
             If v.Length = 9 Then
                 Dim s As String = toStr(v)
@@ -1220,7 +1186,7 @@ Public Class clsModbusGP
             ' byte, so "+39" stores 2.
             v(8) = v(8) And &HFF00
             v(8) = v(8) + mGP.csPrefisso.Length - 1
-            Dim vr() As Byte = New Byte() {}
+            Dim vr() As Byte
             vr = mModbus.Write_Multiple_Register(2008, 9, v)
             If vr.Length > 0 Then
                 Return True
@@ -1237,7 +1203,6 @@ Public Class clsModbusGP
     Public Function read_Modem_GSM_Telefono() As Boolean
         Try
             Dim v() As Integer
-            v = New Integer() {}
             v = mModbus.Read_Holding_Registers(3000, 9)
             If v.Length = 9 Then
                 Dim s As String = toStr(v)
@@ -1276,7 +1241,7 @@ Public Class clsModbusGP
                 ' toStr returns an empty string for the whole block.
                 v(0) = 0
             End Try
-            Dim vr() As Byte = New Byte() {}
+            Dim vr() As Byte
             vr = mModbus.Write_Multiple_Register(3000, 9, v)
             If vr.Length > 0 Then
                 Return True
@@ -1293,7 +1258,6 @@ Public Class clsModbusGP
     Public Function read_Modem_GSM_Telefono2() As Boolean
         Try
             Dim v() As Integer
-            v = New Integer() {}
             v = mModbus.Read_Holding_Registers(3034, 9)
             If v.Length = 9 Then
                 ' A zero first register means the second number is disabled. The write produces an
@@ -1338,7 +1302,7 @@ Public Class clsModbusGP
                     v(0) = 0
                 End Try
             End If
-            Dim vr() As Byte = New Byte() {}
+            Dim vr() As Byte
             vr = mModbus.Write_Multiple_Register(3034, 9, v)
             If vr.Length > 0 Then
                 Return True
@@ -1451,7 +1415,6 @@ Public Class clsModbusGP
     Public Function read_DataOra(ByRef d As Date) As Boolean
         Try
             Dim v() As Integer
-            v = New Integer() {}
             v = mModbus.Read_Holding_Registers(4000, 7)
             If v.Length = 7 Then
                 ' Register 4002, the day of the week, follows from the date and is not read.
@@ -1543,7 +1506,6 @@ Public Class clsModbusGP
         ' returns True only when all three succeed. On False, dati may already be partly filled.
         Try
             Dim v() As Integer
-            v = New Integer() {}
             v = mModbus.Read_Holding_Registers(2, 14)
             If v.Length = 14 Then
                 dati.ain1 = mGP.scaling1(v(0))
@@ -1641,7 +1603,6 @@ Public Class clsModbusGP
     Public Function read_memoria_ausiliaria() As Boolean
         Try
             Dim v() As Integer
-            v = New Integer() {}
             v = mModbus.Read_Holding_Registers(5000, 16)
             If v.Length = 16 Then
                 ' The returned array itself becomes memoria_aux. write_memoria_ausiliaria sends it
@@ -1660,7 +1621,7 @@ Public Class clsModbusGP
 
     Public Function write_memoria_ausiliaria() As Boolean
         Try
-            Dim v() As Byte = New Byte() {}
+            Dim v() As Byte
             v = mModbus.Write_Multiple_Register(5000, 16, mGP.memoria_aux)
             If v.Length > 0 Then
                 Return True
@@ -1677,7 +1638,6 @@ Public Class clsModbusGP
     Public Function read_GPRS_user() As Boolean
         Try
             Dim v() As Integer
-            v = New Integer() {}
             v = mModbus.Read_Holding_Registers(6000, 16)
             If v.Length = 16 Then
                 mGP.gprs_user = toStr(v)
@@ -1695,7 +1655,7 @@ Public Class clsModbusGP
             ' Sixteen registers hold at most 32 characters. Longer text throws and returns False.
             Dim v() As Integer = New Integer(15) {}
             antiToStr(v, mGP.gprs_user)
-            Dim vr() As Byte = New Byte() {}
+            Dim vr() As Byte
             vr = mModbus.Write_Multiple_Register(6000, 16, v)
             If vr.Length > 0 Then
                 Return True
@@ -1710,7 +1670,6 @@ Public Class clsModbusGP
     Public Function read_GPRS_psw() As Boolean
         Try
             Dim v() As Integer
-            v = New Integer() {}
             v = mModbus.Read_Holding_Registers(6016, 16)
             If v.Length = 16 Then
                 mGP.gprs_psw = toStr(v)
@@ -1727,7 +1686,7 @@ Public Class clsModbusGP
         Try
             Dim v() As Integer = New Integer(15) {}
             antiToStr(v, mGP.gprs_psw)
-            Dim vr() As Byte = New Byte() {}
+            Dim vr() As Byte
             vr = mModbus.Write_Multiple_Register(6016, 16, v)
             If vr.Length > 0 Then
                 Return True
@@ -1743,7 +1702,6 @@ Public Class clsModbusGP
     Public Function read_GPRS_apn() As Boolean
         Try
             Dim v() As Integer
-            v = New Integer() {}
             v = mModbus.Read_Holding_Registers(6032, 20)
             If v.Length = 20 Then
                 mGP.gprs_apn = toStr(v)
@@ -1761,7 +1719,7 @@ Public Class clsModbusGP
             ' Twenty registers hold at most 40 characters.
             Dim v() As Integer = New Integer(19) {}
             antiToStr(v, mGP.gprs_apn)
-            Dim vr() As Byte = New Byte() {}
+            Dim vr() As Byte
             vr = mModbus.Write_Multiple_Register(6032, 20, v)
             If vr.Length > 0 Then
                 Return True
@@ -1776,7 +1734,6 @@ Public Class clsModbusGP
     Public Function read_GPRS_dns1() As Boolean
         Try
             Dim v() As Integer
-            v = New Integer() {}
             v = mModbus.Read_Holding_Registers(6052, 6)
             If v.Length = 6 Then
                 mGP.gprs_dns1 = toStr(v)
@@ -1794,7 +1751,7 @@ Public Class clsModbusGP
             ' Six registers hold at most 12 characters.
             Dim v() As Integer = New Integer(5) {}
             antiToStr(v, mGP.gprs_dns1)
-            Dim vr() As Byte = New Byte() {}
+            Dim vr() As Byte
             vr = mModbus.Write_Multiple_Register(6052, 6, v)
             If vr.Length > 0 Then
                 Return True
@@ -1809,7 +1766,6 @@ Public Class clsModbusGP
     Public Function read_GPRS_dns2() As Boolean
         Try
             Dim v() As Integer
-            v = New Integer() {}
             v = mModbus.Read_Holding_Registers(6058, 6)
             If v.Length = 6 Then
                 mGP.gprs_dns2 = toStr(v)
@@ -1826,7 +1782,7 @@ Public Class clsModbusGP
         Try
             Dim v() As Integer = New Integer(5) {}
             antiToStr(v, mGP.gprs_dns2)
-            Dim vr() As Byte = New Byte() {}
+            Dim vr() As Byte
             vr = mModbus.Write_Multiple_Register(6058, 6, v)
             If vr.Length > 0 Then
                 Return True
@@ -1842,7 +1798,6 @@ Public Class clsModbusGP
     Public Function read_SMTP_user() As Boolean
         Try
             Dim v() As Integer
-            v = New Integer() {}
             v = mModbus.Read_Holding_Registers(6100, 64)
             If v.Length = 64 Then
                 mGP.smtp_user = toStr(v)
@@ -1860,7 +1815,7 @@ Public Class clsModbusGP
             ' Sixty-four registers hold at most 128 characters.
             Dim v() As Integer = New Integer(63) {}
             antiToStr(v, mGP.smtp_user)
-            Dim vr() As Byte = New Byte() {}
+            Dim vr() As Byte
             vr = mModbus.Write_Multiple_Register(6100, 64, v)
             If vr.Length > 0 Then
                 Return True
@@ -1875,7 +1830,6 @@ Public Class clsModbusGP
     Public Function read_SMTP_psw() As Boolean
         Try
             Dim v() As Integer
-            v = New Integer() {}
             v = mModbus.Read_Holding_Registers(6164, 64)
             If v.Length = 64 Then
                 mGP.smtp_psw = toStr(v)
@@ -1892,7 +1846,7 @@ Public Class clsModbusGP
         Try
             Dim v() As Integer = New Integer(63) {}
             antiToStr(v, mGP.smtp_psw)
-            Dim vr() As Byte = New Byte() {}
+            Dim vr() As Byte
             vr = mModbus.Write_Multiple_Register(6164, 64, v)
             If vr.Length > 0 Then
                 Return True
@@ -1907,7 +1861,6 @@ Public Class clsModbusGP
     Public Function read_SMTP_server() As Boolean
         Try
             Dim v() As Integer
-            v = New Integer() {}
             v = mModbus.Read_Holding_Registers(6228, 64)
             If v.Length = 64 Then
                 mGP.smtp_server = toStr(v)
@@ -1944,7 +1897,7 @@ Public Class clsModbusGP
             Else
                 antiToStr(v, mGP.smtp_server)
             End If
-            Dim vr() As Byte = New Byte() {}
+            Dim vr() As Byte
             vr = mModbus.Write_Multiple_Register(6228, 64, v)
             If vr.Length > 0 Then
                 ' The second block is always written, as zeros when the text fits in the first.
@@ -1964,7 +1917,6 @@ Public Class clsModbusGP
     Public Function read_SMTP_sender() As Boolean
         Try
             Dim v() As Integer
-            v = New Integer() {}
             v = mModbus.Read_Holding_Registers(6356, 64)
             If v.Length = 64 Then
                 mGP.smtp_sender = toStr(v)
@@ -1997,7 +1949,7 @@ Public Class clsModbusGP
             Else
                 antiToStr(v, mGP.smtp_sender)
             End If
-            Dim vr() As Byte = New Byte() {}
+            Dim vr() As Byte
             vr = mModbus.Write_Multiple_Register(6356, 64, v)
             If vr.Length > 0 Then
                 vr = mModbus.Write_Multiple_Register(6420, 64, w)
@@ -2014,7 +1966,6 @@ Public Class clsModbusGP
     Public Function read_SMTP_to() As Boolean
         Try
             Dim v() As Integer
-            v = New Integer() {}
             v = mModbus.Read_Holding_Registers(6484, 64)
             If v.Length = 64 Then
                 mGP.smtp_to = toStr(v)
@@ -2047,7 +1998,7 @@ Public Class clsModbusGP
             Else
                 antiToStr(v, mGP.smtp_to)
             End If
-            Dim vr() As Byte = New Byte() {}
+            Dim vr() As Byte
             vr = mModbus.Write_Multiple_Register(6484, 64, v)
             If vr.Length > 0 Then
                 vr = mModbus.Write_Multiple_Register(6548, 64, w)
@@ -2065,7 +2016,6 @@ Public Class clsModbusGP
     Public Function read_SMTP_cc() As Boolean
         Try
             Dim v() As Integer
-            v = New Integer() {}
             v = mModbus.Read_Holding_Registers(6612, 64)
             If v.Length = 64 Then
                 mGP.smtp_cc = toStr(v)
@@ -2096,7 +2046,7 @@ Public Class clsModbusGP
             Else
                 antiToStr(v, mGP.smtp_cc)
             End If
-            Dim vr() As Byte = New Byte() {}
+            Dim vr() As Byte
             vr = mModbus.Write_Multiple_Register(6612, 64, v)
             If vr.Length > 0 Then
                 vr = mModbus.Write_Multiple_Register(6676, 64, w)
@@ -2114,7 +2064,6 @@ Public Class clsModbusGP
     Public Function read_SMTP_tcpPort() As Boolean
         Try
             Dim v() As Integer
-            v = New Integer() {}
             v = mModbus.Read_Holding_Registers(6740, 3)
             If v.Length = 3 Then
                 ' The port is stored as text, up to six characters in three registers.
@@ -2132,7 +2081,7 @@ Public Class clsModbusGP
         Try
             Dim v() As Integer = New Integer(2) {}
             antiToStr(v, mGP.smtp_tcpPort)
-            Dim vr() As Byte = New Byte() {}
+            Dim vr() As Byte
             vr = mModbus.Write_Multiple_Register(6740, 3, v)
             If vr.Length > 0 Then
                 Return True
@@ -2148,7 +2097,6 @@ Public Class clsModbusGP
     Public Function read_FTP_address() As Boolean
         Try
             Dim v() As Integer
-            v = New Integer() {}
             v = mModbus.Read_Holding_Registers(7000, 64)
             If v.Length = 64 Then
                 mGP.ftp_address = toStr(v)
@@ -2181,7 +2129,7 @@ Public Class clsModbusGP
             Else
                 antiToStr(v, mGP.ftp_address)
             End If
-            Dim vr() As Byte = New Byte() {}
+            Dim vr() As Byte
             vr = mModbus.Write_Multiple_Register(7000, 64, v)
             If vr.Length > 0 Then
                 vr = mModbus.Write_Multiple_Register(7064, 64, w)
@@ -2199,7 +2147,6 @@ Public Class clsModbusGP
     Public Function read_Send_Mode() As Boolean
         Try
             Dim v() As Integer
-            v = New Integer() {}
             v = mModbus.Read_Holding_Registers(112, 1)
             If v.Length = 1 Then
                 mGP.send_mode = v(0)
@@ -2216,7 +2163,7 @@ Public Class clsModbusGP
         Try
             Dim v() As Integer = New Integer(0) {}
             v(0) = mGP.send_mode
-            Dim vr() As Byte = New Byte() {}
+            Dim vr() As Byte
             vr = mModbus.Write_Multiple_Register(112, 1, v)
             If vr.Length > 0 Then
                 Return True
@@ -2231,7 +2178,6 @@ Public Class clsModbusGP
     Public Function read_POP3_address() As Boolean
         Try
             Dim v() As Integer
-            v = New Integer() {}
             v = mModbus.Read_Holding_Registers(6864, 64)
             If v.Length = 64 Then
                 mGP.pop3_server = toStr(v)
@@ -2264,7 +2210,7 @@ Public Class clsModbusGP
             Else
                 antiToStr(v, mGP.pop3_server)
             End If
-            Dim vr() As Byte = New Byte() {}
+            Dim vr() As Byte
             vr = mModbus.Write_Multiple_Register(6864, 64, v)
             If vr.Length > 0 Then
                 vr = mModbus.Write_Multiple_Register(6928, 64, w)
@@ -2282,7 +2228,6 @@ Public Class clsModbusGP
     Public Function read_POP3_user() As Boolean
         Try
             Dim v() As Integer
-            v = New Integer() {}
             v = mModbus.Read_Holding_Registers(6800, 16)
             If v.Length = 16 Then
                 mGP.pop3_user = toStr(v)
@@ -2299,7 +2244,7 @@ Public Class clsModbusGP
         Try
             Dim v() As Integer = New Integer(15) {}
             antiToStr(v, mGP.pop3_user)
-            Dim vr() As Byte = New Byte() {}
+            Dim vr() As Byte
             vr = mModbus.Write_Multiple_Register(6800, 16, v)
             If vr.Length > 0 Then
                 Return True
@@ -2314,7 +2259,6 @@ Public Class clsModbusGP
     Public Function read_POP3_psw() As Boolean
         Try
             Dim v() As Integer
-            v = New Integer() {}
             v = mModbus.Read_Holding_Registers(6816, 16)
             If v.Length = 16 Then
                 mGP.pop3_psw = toStr(v)
@@ -2331,7 +2275,7 @@ Public Class clsModbusGP
         Try
             Dim v() As Integer = New Integer(15) {}
             antiToStr(v, mGP.pop3_psw)
-            Dim vr() As Byte = New Byte() {}
+            Dim vr() As Byte
             vr = mModbus.Write_Multiple_Register(6816, 16, v)
             If vr.Length > 0 Then
                 Return True
@@ -2346,7 +2290,6 @@ Public Class clsModbusGP
     Public Function read_POP3_tcpPort() As Boolean
         Try
             Dim v() As Integer
-            v = New Integer() {}
             v = mModbus.Read_Holding_Registers(6992, 3)
             If v.Length = 3 Then
                 mGP.pop3_tcpPort = toStr(v)
@@ -2363,7 +2306,7 @@ Public Class clsModbusGP
         Try
             Dim v() As Integer = New Integer(2) {}
             antiToStr(v, mGP.pop3_tcpPort)
-            Dim vr() As Byte = New Byte() {}
+            Dim vr() As Byte
             vr = mModbus.Write_Multiple_Register(6992, 3, v)
             If vr.Length > 0 Then
                 Return True
@@ -2378,7 +2321,6 @@ Public Class clsModbusGP
     Public Function read_POP3_del() As Boolean
         Try
             Dim v() As Integer
-            v = New Integer() {}
             v = mModbus.Read_Holding_Registers(6995, 1)
             If v.Length = 1 Then
                 Dim s As String
@@ -2407,7 +2349,7 @@ Public Class clsModbusGP
             Else
                 antiToStr(v, "0")
             End If
-            Dim vr() As Byte = New Byte() {}
+            Dim vr() As Byte
             vr = mModbus.Write_Multiple_Register(6995, 1, v)
             If vr.Length > 0 Then
                 Return True
@@ -2422,7 +2364,6 @@ Public Class clsModbusGP
     Public Function read_Send_File_Delay() As Boolean
         Try
             Dim v() As Integer
-            v = New Integer() {}
             v = mModbus.Read_Holding_Registers(113, 1)
             If v.Length = 1 Then
                 mGP.file_send_delay = v(0)
@@ -2439,7 +2380,7 @@ Public Class clsModbusGP
         Try
             Dim v() As Integer = New Integer(0) {}
             v(0) = mGP.file_send_delay
-            Dim vr() As Byte = New Byte() {}
+            Dim vr() As Byte
             vr = mModbus.Write_Multiple_Register(113, 1, v)
             If vr.Length > 0 Then
                 Return True
