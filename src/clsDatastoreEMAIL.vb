@@ -29,7 +29,6 @@ Public Class clsDatastoreEMAIL
     Public Sub processEMAILs()
         Dim n, i As Integer
         Dim fname As String
-        Dim e As Exception
 
         n = op.nEmails
         For i = 1 To n
@@ -47,7 +46,6 @@ Public Class clsDatastoreEMAIL
                         op.getEmailMessage(i).SaveToMIMEEmailFile(fname, True)
                     End If
                 Catch ex As Exception
-                    e = ex
                     'errore nella processEMAILs
                 End Try
             End If

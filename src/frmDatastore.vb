@@ -55,7 +55,6 @@ Public Class frmDatastore
             Thread.CurrentThread.CurrentCulture = CultureInfo.CreateSpecificCulture(Me.cult)
             Thread.CurrentThread.CurrentUICulture = CultureInfo.CreateSpecificCulture(Me.cult)
         Catch ex As Exception
-            Dim z As Exception = ex
             Me.cult = "en"
             Thread.CurrentThread.CurrentCulture = CultureInfo.CreateSpecificCulture(Me.cult)
             Thread.CurrentThread.CurrentUICulture = CultureInfo.CreateSpecificCulture(Me.cult)
@@ -160,7 +159,6 @@ Public Class frmDatastore
                         Exit For
                     End If
                 Catch ex As Exception
-                    Dim z As Exception = ex
                     Thread.Sleep(1000)
                 End Try
             Next
@@ -184,7 +182,6 @@ Public Class frmDatastore
                 mostraMsg(My.Resources.Resources.versioneAggiornata, frmVisualizzaMessaggio.ModoMessaggio)
             End If
         Catch ex As Exception
-            Dim z As Exception = ex
             mostraMsg(My.Resources.Resources.Aggiornamento, frmVisualizzaMessaggio.ModoErrore)
         End Try
     End Sub

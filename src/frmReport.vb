@@ -61,7 +61,7 @@ Public Class frmReport
     End Sub
 
     Private Sub frmReport_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Resize
-        If CInt(SplitContainer1.Height) > 40 Then
+        If SplitContainer1.Height > 40 Then
             ' Keeps the button strip 80 px tall under the viewer. For example, a height of 361
             ' puts the splitter at 281.
             If SplitContainer1.Height - 80 >= SplitContainer1.Panel1MinSize Then
