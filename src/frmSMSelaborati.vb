@@ -5,7 +5,7 @@ Public Class frmSMSelaborati
     ''' <summary>
     ''' Hidden, not closed, so the form can be shown again.
     ''' </summary>
-    Private Sub UcSMSnonGestiti1_Esci() Handles UcSMSelaborati1.Esci
+    Private Sub UcSMSelaborati1_Esci() Handles UcSMSelaborati1.Esci
         Me.DialogResult = DialogResult.Cancel ' ends ShowDialog: under Mono Hide alone leaves the calling window disabled
         Me.Hide()
     End Sub

@@ -564,7 +564,7 @@ Partial Public Class ucProgetto
     End Sub
 
 
-    Private Sub TextBox2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtStazioneTestCSQmed.TextChanged
+    Private Sub txtStazioneTestCSQmed_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtStazioneTestCSQmed.TextChanged
 
     End Sub
 
