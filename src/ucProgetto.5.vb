@@ -29,7 +29,7 @@ Partial Public Class ucProgetto
             copyFromPrj()
             ' Cleared after copyFromPrj, so a freshly loaded project counts as unmodified.
             changePrj = False
-            setStato(6)
+            setStato(StatiUI.PaginaStazioni)
 
         End If
 
@@ -433,7 +433,7 @@ Partial Public Class ucProgetto
             ' False marks a new station, as opposed to editing an existing one.
             modificaStazione = False
 
-            setStato(10)
+            setStato(StatiUI.PaginaStazioneGenerale)
         Else
             'messagio errore
             Call frmDatastore.mostraMsg(My.Resources.CFG_erroreStazioneDefault, frmVisualizzaMessaggio.ModoErrore)
@@ -832,7 +832,7 @@ Partial Public Class ucProgetto
             copyFromStaz(stazione)
 
             changePrj = True
-            setStato(10)
+            setStato(StatiUI.PaginaStazioneGenerale)
             modificaStazione = False
         End If
 
@@ -870,7 +870,7 @@ Partial Public Class ucProgetto
         changePrj = True
         ' True marks that the loaded station is being edited in place.
         modificaStazione = True
-        setStato(10)
+        setStato(StatiUI.PaginaStazioneGenerale)
 
     End Sub
 
@@ -890,9 +890,9 @@ Partial Public Class ucProgetto
 #End Region
 
     Private Function inProgetto() As Boolean
-        ' States up to 6, and state 39, belong to the project section. The others are station
-        ' pages, so Home returns to the start of the section the user is in.
-        If (stato <= 6) Or (stato = 39) Then
+        ' States up to PaginaStazioni, and PaginaPOP3ds, belong to the project section. The others
+        ' are station pages, so Home returns to the start of the section the user is in.
+        If (stato <= StatiUI.PaginaStazioni) Or (stato = StatiUI.PaginaPOP3ds) Then
 
             inProgetto = True
         Else

@@ -259,7 +259,7 @@ Partial Public Class ucProgetto
         End If
         copyFromStaz(stazione)
         mOperazioniProgetto.setStazione(Me.mappaListaStazioni(Me.lvStazioni.SelectedIndices(0)))
-        setStato(7)
+        setStato(StatiUI.PaginaStazioneDataOra)
     End Sub
 
     Private Sub btnStazioneInvia_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStazioneInvia.Click
@@ -270,7 +270,7 @@ Partial Public Class ucProgetto
         End If
         copyFromStaz(stazione)
         mOperazioniProgetto.setStazione(Me.mappaListaStazioni(Me.lvStazioni.SelectedIndices(0)))
-        setStato(8)
+        setStato(StatiUI.PaginaStazioneInvia)
     End Sub
 
     Private Sub btnStazioneLeggi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStazioneLeggi.Click
@@ -280,7 +280,7 @@ Partial Public Class ucProgetto
         End If
         copyFromStaz(stazione)
         mOperazioniProgetto.setStazione(Me.mappaListaStazioni(Me.lvStazioni.SelectedIndices(0)))
-        setStato(9)
+        setStato(StatiUI.PaginaStazioneLeggi)
     End Sub
 
     Private Sub btnStazioneTest_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStazioneTest.Click
@@ -290,7 +290,7 @@ Partial Public Class ucProgetto
         End If
         copyFromStaz(stazione)
         mOperazioniProgetto.setStazione(Me.mappaListaStazioni(Me.lvStazioni.SelectedIndices(0)))
-        setStato(34)
+        setStato(StatiUI.PaginaStazioneTest)
     End Sub
 
 #Region "CONNESSIONE, DIS, MOFICHE DATA E ORA"
@@ -562,7 +562,7 @@ Partial Public Class ucProgetto
             copyFromStaz(mOperazioniProgetto.getStazione)
             changePrj = True
             modificaStazione = True
-            setStato(10)
+            setStato(StatiUI.PaginaStazioneGenerale)
         End If
     End Sub
 

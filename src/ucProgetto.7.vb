@@ -3,7 +3,7 @@ Partial Public Class ucProgetto
     Inherits System.Windows.Forms.UserControl
 
     ''' <summary>
-    ''' The values are fixed integers, and btnSalva_Click compares stato with 0.
+    ''' The values are fixed integers: stato holds them, and each indexes tabs and the page tables.
     ''' </summary>
     Private Enum StatiUI As Integer
         PaginaProgetto = 0
@@ -603,13 +603,13 @@ Partial Public Class ucProgetto
     End Sub
 
     ''' <summary>
-    ''' When inProgetto() and stato is 0, the control exits without saving. When saving fails,
+    ''' When inProgetto() and stato is PaginaProgetto, the control exits without saving. When saving fails,
     ''' nothing changes and the user stays on the current page.
     ''' </summary>
     Private Sub btnSalva_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSalva.Click
         changePrj = True
         If changePrj Then
-            If inProgetto() And stato = 0 Then
+            If inProgetto() And stato = StatiUI.PaginaProgetto Then
                 ' chiudi configurazione
                 RaiseEvent Uscita()
                 setInizio()
