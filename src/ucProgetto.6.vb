@@ -46,14 +46,7 @@ Partial Public Class ucProgetto
                 frmDatastore.mostraMsg(My.Resources.CFG_erroreSalvareProgetto, frmVisualizzaMessaggio.ModoErrore)
                 Return False
             Else
-                ' cancello lo vecchio .prjds
-                If Not String.Equals(Me.progettoNomeEdit, prj.filename, StringComparison.OrdinalIgnoreCase) Then
-                    Try
-                        File.Delete(progettoNomeEdit)
-                    Catch ex As Exception
-
-                    End Try
-                End If
+                cancellaVecchioProgetto()
                 changePrj = False
                 Return True      'prj.save ha salvato anche tutti gli oggetti
             End If
@@ -135,14 +128,7 @@ Partial Public Class ucProgetto
                 frmDatastore.mostraMsg(My.Resources.CFG_erroreSalvareStazione, frmVisualizzaMessaggio.ModoErrore)
                 Return False
             End If
-            ' cancello il vecchio .prjds
-            If Not String.Equals(Me.progettoNomeEdit, prj.filename, StringComparison.OrdinalIgnoreCase) Then
-                Try
-                    File.Delete(progettoNomeEdit)
-                Catch ex As Exception
-
-                End Try
-            End If
+            cancellaVecchioProgetto()
 
             ' caricare l'intero progetto elimina la stazione corrente
             If Not prj.load(prj.filename) Then
@@ -154,6 +140,17 @@ Partial Public Class ucProgetto
             Return True
         End If
     End Function
+
+    ' cancello il vecchio .prjds, se il progetto è stato salvato con un altro nome
+    Private Sub cancellaVecchioProgetto()
+        If Not String.Equals(Me.progettoNomeEdit, prj.filename, StringComparison.OrdinalIgnoreCase) Then
+            Try
+                File.Delete(progettoNomeEdit)
+            Catch ex As Exception
+
+            End Try
+        End If
+    End Sub
 
     '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
     '   GESTIONE PAGINA NOME E SELEZIONE PROGETTO

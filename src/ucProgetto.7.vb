@@ -525,41 +525,28 @@ Partial Public Class ucProgetto
     ''' unchanged.
     ''' </summary>
     Private Sub setTimers()
-        Select Case cmbStazioneTMR1.SelectedIndex
+        setTimer(cmbStazioneTMR1, timeStazioneTMR1)
+        setTimer(cmbStazioneTMR2, timeStazioneTMR2)
+    End Sub
+
+    Private Sub setTimer(ByVal cmb As ComboBox, ByVal t As DateTimePicker)
+        Select Case cmb.SelectedIndex
             Case 1  ' ogni ora
-                timeStazioneTMR1.Value = New Date(2000, 1, 1, timeStazioneTMR1.Value.Hour, 1, 0)
+                t.Value = New Date(2000, 1, 1, t.Value.Hour, 1, 0)
             Case 2  ' ogni 2 ore
-                timeStazioneTMR1.Value = New Date(2000, 1, 1, timeStazioneTMR1.Value.Hour, 2, 0)
+                t.Value = New Date(2000, 1, 1, t.Value.Hour, 2, 0)
             Case 3  ' ogni 4 ore
-                timeStazioneTMR1.Value = New Date(2000, 1, 1, timeStazioneTMR1.Value.Hour, 4, 0)
+                t.Value = New Date(2000, 1, 1, t.Value.Hour, 4, 0)
             Case 4  ' ogni 8 ore
-                timeStazioneTMR1.Value = New Date(2000, 1, 1, timeStazioneTMR1.Value.Hour, 8, 0)
+                t.Value = New Date(2000, 1, 1, t.Value.Hour, 8, 0)
             Case 5  ' ogni giorno
-                timeStazioneTMR1.Value = New Date(2000, 1, 1, 1, timeStazioneTMR1.Value.Minute, 0)
+                t.Value = New Date(2000, 1, 1, 1, t.Value.Minute, 0)
             Case 6  ' ogni 2 giorni
-                timeStazioneTMR1.Value = New Date(2000, 1, 1, 2, timeStazioneTMR1.Value.Minute, 0)
+                t.Value = New Date(2000, 1, 1, 2, t.Value.Minute, 0)
             Case 7  ' ogni 4 giorni
-                timeStazioneTMR1.Value = New Date(2000, 1, 1, 4, timeStazioneTMR1.Value.Minute, 0)
+                t.Value = New Date(2000, 1, 1, 4, t.Value.Minute, 0)
             Case 8  ' ogni 8 giorni
-                timeStazioneTMR1.Value = New Date(2000, 1, 1, 8, timeStazioneTMR1.Value.Minute, 0)
-        End Select
-        Select Case cmbStazioneTMR2.SelectedIndex
-            Case 1  ' ogni ora
-                timeStazioneTMR2.Value = New Date(2000, 1, 1, timeStazioneTMR2.Value.Hour, 1, 0)
-            Case 2  ' ogni 2 ore
-                timeStazioneTMR2.Value = New Date(2000, 1, 1, timeStazioneTMR2.Value.Hour, 2, 0)
-            Case 3  ' ogni 4 ore
-                timeStazioneTMR2.Value = New Date(2000, 1, 1, timeStazioneTMR2.Value.Hour, 4, 0)
-            Case 4  ' ogni 8 ore
-                timeStazioneTMR2.Value = New Date(2000, 1, 1, timeStazioneTMR2.Value.Hour, 8, 0)
-            Case 5  ' ogni giorno
-                timeStazioneTMR2.Value = New Date(2000, 1, 1, 1, timeStazioneTMR2.Value.Minute, 0)
-            Case 6  ' ogni 2 giorni
-                timeStazioneTMR2.Value = New Date(2000, 1, 1, 2, timeStazioneTMR2.Value.Minute, 0)
-            Case 7  ' ogni 4 giorni
-                timeStazioneTMR2.Value = New Date(2000, 1, 1, 4, timeStazioneTMR2.Value.Minute, 0)
-            Case 8  ' ogni 8 giorni
-                timeStazioneTMR2.Value = New Date(2000, 1, 1, 8, timeStazioneTMR2.Value.Minute, 0)
+                t.Value = New Date(2000, 1, 1, 8, t.Value.Minute, 0)
         End Select
     End Sub
 
