@@ -1050,14 +1050,17 @@ Public Class clsOperazioniProgetto
                 fileloc(0) = IO.Path.Combine(mPrj.workingdir, fname)
 
                 ' Each matching file is downloaded into workingdir and then deleted from the
-                ' server, so it is fetched only once.
+                ' server, so it is fetched only once. A file that fails to download stays on the
+                ' server for the next pass.
                 ftpInd = mFTP.Get_Files(fileftp, fileloc)
-                'li scarico nellla cartella del config
-                ftpDwnFiles.Add(fileloc(0))
-                ' Kept in step with ftpDwnFiles, so the same index gives a file and its prefix.
-                ftpDwnPrefix.Add(file)
-                'e li cancello dal server
-                ftpInd = mFTP.Delete_Files(fileftp, True)
+                If ftpInd = fileftp.Length Then
+                    'li scarico nellla cartella del config
+                    ftpDwnFiles.Add(fileloc(0))
+                    ' Kept in step with ftpDwnFiles, so the same index gives a file and its prefix.
+                    ftpDwnPrefix.Add(file)
+                    'e li cancello dal server
+                    ftpInd = mFTP.Delete_Files(fileftp, True)
+                End If
             End If
         Next
 

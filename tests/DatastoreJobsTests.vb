@@ -215,6 +215,12 @@ Public Class DatastoreJobsTests
         Assert.True(ftp.getFTPfiles())
         ftp.processFTPfiles()
         Assert.True(File.Exists(Path.Combine(dir, "dati_00A1_2.csv")))
+
+        ' A file that can't be downloaded (a folder holds its name in the working folder) stays on the server.
+        Directory.CreateDirectory(Path.Combine(dir, "dati_00A1_3.csv"))
+        File.WriteAllLines(Path.Combine(ftpDir, "dati_00A1_3.csv"), {"DATE;TIME;AIN1;AIN2", "18/01/2024;09.30.00;1500;-100"})
+        Assert.True(ftp.getFTPfiles())
+        Assert.True(File.Exists(Path.Combine(ftpDir, "dati_00A1_3.csv")))
     End Sub
 
     ' Automatic start: the scheduler calls the station in its power-on window through the modem and stores
